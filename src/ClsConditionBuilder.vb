@@ -170,9 +170,9 @@ Public Class ClsConditionBuilder
         Try
 
             For Each dr As DataRow In dtConditions.Rows
-                ' Each row contributes " And " followed by the field name and its operator text.
+                ' Each row contributes " And " followed by the field name, a space and its operator text.
                 ' The first "And" is stripped below when no WHERE is present yet.
-                Query.Append(" And " & dr("FIELD_NAME") & GetBasicCondition(CType(dr("COMPARISON_OPERATOR"), ComparisionOperator), CType(dr("DATA_TYPE"), DataType), dr("CONDITION1"), dr("CONDITION2"), CType(dr("DATE_WITH_HASH"), Boolean)))
+                Query.Append(" And " & dr("FIELD_NAME") & " " & GetBasicCondition(CType(dr("COMPARISON_OPERATOR"), ComparisionOperator), CType(dr("DATA_TYPE"), DataType), dr("CONDITION1"), dr("CONDITION2"), CType(dr("DATE_WITH_HASH"), Boolean)))
             Next
             If Not Query.ToString() = "" Then
                 If Not BaseQuery = "" Then

@@ -14,7 +14,7 @@ Public Class clsBakup
     '----------------------------
     ' File Path
     '----------------------------
-    <Editor(GetType(fPdJe46xErJVr7ClUI.pbrtmYaYdTfroLer4a), GetType(System.Drawing.Design.UITypeEditor))>
+    <Editor(GetType(DMSPathEditor), GetType(System.Drawing.Design.UITypeEditor))>
     Public Property Backup_Path() As String
         Get
             Return WSINucB0Ul

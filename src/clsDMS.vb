@@ -6,9 +6,9 @@ Public Class clsDMS
     Private m_strDMS As String
 
     ''' <summary>
-    ''' A PropertyGrid edits DMS_Path through the fruComPath editor instead of a plain text box.
+    ''' A PropertyGrid edits DMS_Path through the DMSPathEditor editor instead of a plain text box.
     ''' </summary>
-    <Editor(GetType(fruComPath), GetType(UITypeEditor))> _
+    <Editor(GetType(DMSPathEditor), GetType(UITypeEditor))> _
     Public Property DMS_Path() As String
         Get
             Return Me.m_strDMS
@@ -100,7 +100,7 @@ Public Class ClsDMSFile
                 ' Also sets mstrFile_Folder, which wf_CheckFileExists reads later.
                 strFolder = Check_and_return_Folder(ModuleName, ID)
                 'save the file path to the string path 
-                sPath = strFolder & "\" & FileName
+                sPath = strFolder & IO.Path.DirectorySeparatorChar & FileName
             End If
             Return sPath
         Catch ex As Exception
@@ -280,11 +280,11 @@ Public Class ClsDMSFile
             Dim tempS As String()
             ' The file name is the text after the last backslash; a path without one is used
             ' whole. For example, "C:\in\a.pdf" gives "a.pdf".
-            tempS = Split(mstrpathfromFile, "\")
+            tempS = Split(IO.Path.GetFileName(mstrpathfromFile), "\")
             Dim i As Integer
             i = tempS.GetUpperBound(0)
             ' Throws IOException if a file with that name already exists in the target folder.
-            File.Copy(mstrpathfromFile, mstrFile_Folder & "\" & tempS(i))
+            File.Copy(mstrpathfromFile, mstrFile_Folder & IO.Path.DirectorySeparatorChar & tempS(i))
             tempS = Nothing
             i = Nothing
 
@@ -310,7 +310,7 @@ Public Class ClsDMSFile
 
             ' For example, appDMSPath "C:\DMS", module "Items" and ID 42 give "C:\DMS\Items\42".
             ' The result is also kept in mstrFile_Folder.
-            mstrFile_Folder = clsProjectSettings.appDMSPath & "\" & strModulename & "\" & CStr(inID)
+            mstrFile_Folder = IO.Path.Combine(clsProjectSettings.appDMSPath, strModulename, CStr(inID))
             Return mstrFile_Folder
         Catch ex As Exception
             Throw ex
@@ -330,8 +330,8 @@ Public Class ClsDMSFile
 
         Try
             ' Uses the folder from the last Save or RetrieveFile. Before either call the folder is
-            ' Nothing, so the path checked is "\" followed by filename.
-            If File.Exists(mstrFile_Folder & "\" & filename) Then
+            ' Nothing, so the path checked is the bare filename.
+            If File.Exists(IO.Path.Combine(mstrFile_Folder & "", filename)) Then
                 Return True
             Else
                 Return False
@@ -347,7 +347,7 @@ Public Class ClsDMSFile
             ' Unlike RetrieveFile, this rejects negative IDs and returns "". It creates nothing
             ' and leaves mstrFile_Folder unchanged.
             If ModuleName <> "" AndAlso ID > 0 Then
-                strFolder = clsProjectSettings.appDMSPath & "\" & ModuleName & "\" & ID
+                strFolder = IO.Path.Combine(clsProjectSettings.appDMSPath, ModuleName, CStr(ID))
             End If
             Return strFolder
         Catch ex As Exception

@@ -124,6 +124,29 @@ Public Class clsDataStore
         End Function
 
         ''' <summary>
+        ''' Runs sqlQuery with values passed as parameters @p0, @p1, … in order and returns what it
+        ''' selects (an empty table for a statement that selects nothing).
+        ''' </summary>
+        Public Shared Function FillStatementWithParameters(ByVal sqlQuery As String, ByVal ParamArray values() As Object) As DataTable
+            Dim objfilltable As New DataTable
+            Using objConnection As DbConnection = pbDbProviderFactory.CreateConnection, objCommand As DbCommand = pbDbProviderFactory.CreateCommand, objDataAdapter As DbDataAdapter = pbDbProviderFactory.CreateDataAdapter
+                objConnection.ConnectionString = clsProjectSettings.appConnString
+                objConnection.Open()
+                objCommand.CommandText = sqlQuery
+                objCommand.Connection = objConnection
+                For i As Integer = 0 To values.Length - 1
+                    Dim objParameter As DbParameter = objCommand.CreateParameter
+                    objParameter.ParameterName = "@p" & i
+                    objParameter.Value = If(values(i), DBNull.Value)
+                    objCommand.Parameters.Add(objParameter)
+                Next
+                objDataAdapter.SelectCommand = objCommand
+                objDataAdapter.Fill(objfilltable)
+            End Using
+            Return objfilltable
+        End Function
+
+        ''' <summary>
         ''' Fills the caller's table, which must already exist. Fill adds rows to whatever it
         ''' already holds; nothing is cleared first.
         ''' </summary>

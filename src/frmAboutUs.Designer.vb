@@ -45,7 +45,7 @@ Partial Class frmAboutUs
         '
         'NewToolStripButton
         '
-        Me.NewToolStripButton.Image = Global.My.Resources.Resources._New
+        Me.NewToolStripButton.Image = Global.My.Resources._New
         Me.NewToolStripButton.ImageTransparentColor = System.Drawing.Color.Black
         Me.NewToolStripButton.Name = "NewToolStripButton"
         Me.NewToolStripButton.Size = New System.Drawing.Size(35, 39)
@@ -60,7 +60,7 @@ Partial Class frmAboutUs
         '
         'SaveToolStripButton
         '
-        Me.SaveToolStripButton.Image = Global.My.Resources.Resources.Save
+        Me.SaveToolStripButton.Image = Global.My.Resources.Save
         Me.SaveToolStripButton.ImageTransparentColor = System.Drawing.Color.Black
         Me.SaveToolStripButton.Name = "SaveToolStripButton"
         Me.SaveToolStripButton.Size = New System.Drawing.Size(35, 39)
@@ -74,7 +74,7 @@ Partial Class frmAboutUs
         '
         'DeleteToolStripButton1
         '
-        Me.DeleteToolStripButton1.Image = Global.My.Resources.Resources.Delete
+        Me.DeleteToolStripButton1.Image = Global.My.Resources.Delete
         Me.DeleteToolStripButton1.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.DeleteToolStripButton1.Name = "DeleteToolStripButton1"
         Me.DeleteToolStripButton1.Size = New System.Drawing.Size(44, 39)
@@ -90,7 +90,7 @@ Partial Class frmAboutUs
         'ExtButton
         '
         Me.ExtButton.Alignment = System.Windows.Forms.ToolStripItemAlignment.Right
-        Me.ExtButton.Image = Global.My.Resources.Resources.close
+        Me.ExtButton.Image = Global.My.Resources.close
         Me.ExtButton.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ExtButton.Name = "ExtButton"
         Me.ExtButton.Size = New System.Drawing.Size(40, 39)

@@ -2,12 +2,12 @@ Imports System.ComponentModel
 
 Public Class frmAboutUs
     ''' <summary>
-    ''' Clears frmAboutUsInstance on close so it no longer refers to this form.
+    ''' Clears GlobalVariables.frmAboutUs on close so it no longer refers to this form.
     ''' </summary>
     Private Sub frmAboutUs_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         Try
 
-            frmAboutUsInstance = Nothing
+            GlobalVariables.frmAboutUs = Nothing
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Critical Error")

@@ -77,7 +77,7 @@ Partial Class frmBrowseProduct
         'PicImage4
         '
         Me.PicImage4.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.PicImage4.Image = Global.My.Resources.Resources.picProImage4_Image
+        Me.PicImage4.Image = Global.My.Resources.picProImage4_Image
         Me.PicImage4.ImageLocation = ""
         Me.PicImage4.Location = New System.Drawing.Point(252, 541)
         Me.PicImage4.Name = "PicImage4"
@@ -89,7 +89,7 @@ Partial Class frmBrowseProduct
         'PicImage3
         '
         Me.PicImage3.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.PicImage3.Image = Global.My.Resources.Resources.picProImage3_Image
+        Me.PicImage3.Image = Global.My.Resources.picProImage3_Image
         Me.PicImage3.ImageLocation = ""
         Me.PicImage3.Location = New System.Drawing.Point(173, 541)
         Me.PicImage3.Name = "PicImage3"
@@ -101,7 +101,7 @@ Partial Class frmBrowseProduct
         'PicImage2
         '
         Me.PicImage2.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.PicImage2.Image = Global.My.Resources.Resources.picProImage2_Image
+        Me.PicImage2.Image = Global.My.Resources.picProImage2_Image
         Me.PicImage2.ImageLocation = ""
         Me.PicImage2.Location = New System.Drawing.Point(94, 541)
         Me.PicImage2.Name = "PicImage2"
@@ -190,7 +190,7 @@ Partial Class frmBrowseProduct
         '
         'PicBoxNext
         '
-        Me.PicBoxNext.Image = Global.My.Resources.Resources.next3
+        Me.PicBoxNext.Image = Global.My.Resources.next3
         Me.PicBoxNext.Location = New System.Drawing.Point(1045, 305)
         Me.PicBoxNext.Name = "PicBoxNext"
         Me.PicBoxNext.Size = New System.Drawing.Size(55, 55)
@@ -200,7 +200,7 @@ Partial Class frmBrowseProduct
         '
         'PicBoxPrevious
         '
-        Me.PicBoxPrevious.Image = Global.My.Resources.Resources.Previous3
+        Me.PicBoxPrevious.Image = Global.My.Resources.Previous3
         Me.PicBoxPrevious.Location = New System.Drawing.Point(3, 305)
         Me.PicBoxPrevious.Name = "PicBoxPrevious"
         Me.PicBoxPrevious.Size = New System.Drawing.Size(55, 55)
@@ -211,7 +211,7 @@ Partial Class frmBrowseProduct
         'pbTitlecolor
         '
         Me.pbTitlecolor.BackColor = System.Drawing.Color.FromArgb(CType(CType(89, Byte), Integer), CType(CType(89, Byte), Integer), CType(CType(89, Byte), Integer))
-        Me.pbTitlecolor.Image = Global.My.Resources.Resources.backarrow
+        Me.pbTitlecolor.Image = Global.My.Resources.backarrow
         Me.pbTitlecolor.Location = New System.Drawing.Point(12, 11)
         Me.pbTitlecolor.Name = "pbTitlecolor"
         Me.pbTitlecolor.Size = New System.Drawing.Size(35, 35)
@@ -281,7 +281,7 @@ Partial Class frmBrowseProduct
         'pbExit
         '
         Me.pbExit.BackColor = System.Drawing.Color.FromArgb(CType(CType(89, Byte), Integer), CType(CType(89, Byte), Integer), CType(CType(89, Byte), Integer))
-        Me.pbExit.Image = Global.My.Resources.Resources.Exit1
+        Me.pbExit.Image = Global.My.Resources.Exit1
         Me.pbExit.Location = New System.Drawing.Point(38, 19)
         Me.pbExit.Name = "pbExit"
         Me.pbExit.Size = New System.Drawing.Size(20, 20)
@@ -292,7 +292,7 @@ Partial Class frmBrowseProduct
         'pbBack
         '
         Me.pbBack.BackColor = System.Drawing.Color.FromArgb(CType(CType(89, Byte), Integer), CType(CType(89, Byte), Integer), CType(CType(89, Byte), Integer))
-        Me.pbBack.Image = Global.My.Resources.Resources.Exit2
+        Me.pbBack.Image = Global.My.Resources.Exit2
         Me.pbBack.Location = New System.Drawing.Point(74, 10)
         Me.pbBack.Name = "pbBack"
         Me.pbBack.Size = New System.Drawing.Size(32, 32)

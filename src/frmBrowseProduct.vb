@@ -29,9 +29,9 @@ Public Class frmBrowseProduct
             p_CategoryId = 0
             ' pbTitlecolor_Click builds a new category form whenever it finds this reference is
             ' Nothing.
-            g_AccessApplication.frmBrowseCategory = Nothing
+            GlobalVariables.frmBrowseCategory = Nothing
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, g_ApplicationTitle)
+            MsgBox(ex.Message, MsgBoxStyle.Critical, ProgramTitle)
         End Try
     End Sub
 
@@ -46,8 +46,8 @@ Public Class frmBrowseProduct
             PicBoxNext.Visible = False
             ' The form is sized to the screen bounds before any position below is worked out from
             ' Me.Width and Me.Height.
-            Me.Height = g_AccessApplication.CommonLibrary.Screen.Bounds.Height
-            Me.Width = g_AccessApplication.CommonLibrary.Screen.Bounds.Width
+            Me.Height = My.Computer.Screen.Bounds.Height
+            Me.Width = My.Computer.Screen.Bounds.Width
 
             ' Arrows sit at half the screen height; on a 1080-pixel screen, 1080 / 2 gives Y =
             ' 540.
@@ -67,7 +67,7 @@ Public Class frmBrowseProduct
                 Call ShowProductItemList()
             End If
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, g_ApplicationTitle)
+            MsgBox(ex.Message, MsgBoxStyle.Critical, ProgramTitle)
         End Try
     End Sub
 
@@ -105,7 +105,7 @@ Public Class frmBrowseProduct
 
             lbPrice.Text = ""
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, g_ApplicationTitle)
+            MsgBox(ex.Message, MsgBoxStyle.Critical, ProgramTitle)
         End Try
 
     End Sub
@@ -124,7 +124,7 @@ Public Class frmBrowseProduct
             ' result gives -1.
             p_TotalCount = dtProductList.Rows.Count - 1
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, g_ApplicationTitle)
+            MsgBox(ex.Message, MsgBoxStyle.Critical, ProgramTitle)
         End Try
     End Sub
 #End Region
@@ -149,7 +149,7 @@ Public Class frmBrowseProduct
             End If
 
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, g_ApplicationTitle)
+            MsgBox(ex.Message, MsgBoxStyle.Critical, ProgramTitle)
         End Try
 
     End Sub
@@ -189,7 +189,7 @@ Public Class frmBrowseProduct
                 If curPriceNew > 0 AndAlso curPriceOld = 0 Then
                     ' The text is Currency, then NumberDecimalSeparator, then the number's own
                     ' ToString.
-                    lblproductprice.Text = clsLocal.Currency & clsLocal.NumberDecimalSeparator & curPriceNew.ToString
+                    lblproductprice.Text = Currency & Application.CurrentCulture.NumberFormat.NumberDecimalSeparator & curPriceNew.ToString
 
                     ' A new Font is built each time so the style is set explicitly rather than
                     ' inherited from the previous product.
@@ -200,11 +200,11 @@ Public Class frmBrowseProduct
                 ' With both prices, PriceOld goes in lblproductprice and PriceNew goes struck out
                 ' in lblproductcode.
                 If curPriceNew > 0 AndAlso curPriceOld > 0 Then
-                    lblproductprice.Text = clsLocal.Currency & clsLocal.NumberDecimalSeparator & curPriceOld.ToString
+                    lblproductprice.Text = Currency & Application.CurrentCulture.NumberFormat.NumberDecimalSeparator & curPriceOld.ToString
 
                     lblproductprice.Font = New Font(lblproductprice.Font, FontStyle.Regular)
 
-                    lblproductcode.Text = clsLocal.Currency & clsLocal.NumberDecimalSeparator & curPriceNew.ToString
+                    lblproductcode.Text = Currency & Application.CurrentCulture.NumberFormat.NumberDecimalSeparator & curPriceNew.ToString
 
                     lblproductcode.Font = New Font(lblproductcode.Font, FontStyle.Strikeout)
                 End If
@@ -304,7 +304,7 @@ Public Class frmBrowseProduct
             End If
 
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, g_ApplicationTitle)
+            MsgBox(ex.Message, MsgBoxStyle.Critical, ProgramTitle)
         Finally
             strProductName = ""
             strMainImage = ""
@@ -338,7 +338,7 @@ Public Class frmBrowseProduct
             End If
 
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, g_ApplicationTitle)
+            MsgBox(ex.Message, MsgBoxStyle.Critical, ProgramTitle)
         End Try
     End Sub
 #End Region
@@ -360,7 +360,7 @@ Public Class frmBrowseProduct
             Application.Exit()
 
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, g_ApplicationTitle)
+            MsgBox(ex.Message, MsgBoxStyle.Critical, ProgramTitle)
 
         End Try
     End Sub
@@ -391,16 +391,16 @@ Public Class frmBrowseProduct
 
     End Sub
 
-    Private Sub PicImageList2_MouseClick(sender As Object, e As EventArgs)
+    Private Sub PicImageList2_MouseClick(sender As Object, e As EventArgs) Handles PicImage2.MouseClick
         pbmainbigproductimage.ImageLocation = PicImage2.ImageLocation
 
     End Sub
 
-    Private Sub PicImageList3_MouseClick(sender As Object, e As EventArgs)
+    Private Sub PicImageList3_MouseClick(sender As Object, e As EventArgs) Handles PicImage3.MouseClick
         pbmainbigproductimage.ImageLocation = PicImage3.ImageLocation
     End Sub
 
-    Private Sub PicImageList4_MouseClick(sender As Object, e As EventArgs)
+    Private Sub PicImageList4_MouseClick(sender As Object, e As EventArgs) Handles PicImage4.MouseClick
         pbmainbigproductimage.ImageLocation = PicImage4.ImageLocation
     End Sub
 
@@ -419,7 +419,7 @@ Public Class frmBrowseProduct
             Call ShowProductItemList()
 
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, g_ApplicationTitle)
+            MsgBox(ex.Message, MsgBoxStyle.Critical, ProgramTitle)
         End Try
     End Sub
 
@@ -436,7 +436,7 @@ Public Class frmBrowseProduct
 
 
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, g_ApplicationTitle)
+            MsgBox(ex.Message, MsgBoxStyle.Critical, ProgramTitle)
         End Try
     End Sub
 
@@ -458,17 +458,17 @@ Public Class frmBrowseProduct
     ''' </summary>
     Private Sub pbTitlecolor_Click(sender As Object, e As EventArgs) Handles pbTitlecolor.Click
         Try
-            If IsNothing(g_AccessApplication.frmBrowseCategory) Then
-                g_AccessApplication.frmBrowseCategory = New frmBrowseCategory
+            If IsNothing(GlobalVariables.frmBrowseCategory) Then
+                GlobalVariables.frmBrowseCategory = New frmBrowseCategory
             End If
-            g_AccessApplication.frmBrowseCategory.Focus()
-            g_AccessApplication.frmBrowseCategory.WindowState = FormWindowState.Maximized
-            g_AccessApplication.frmBrowseCategory.Show()
+            GlobalVariables.frmBrowseCategory.Focus()
+            GlobalVariables.frmBrowseCategory.WindowState = FormWindowState.Maximized
+            GlobalVariables.frmBrowseCategory.Show()
 
             MyBase.Close()
 
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, g_ApplicationTitle)
+            MsgBox(ex.Message, MsgBoxStyle.Critical, ProgramTitle)
         End Try
     End Sub
 
@@ -507,11 +507,11 @@ Public Class frmBrowseProduct
     ''' </summary>
     Private Sub pbTextBackColor_Click(sender As Object, e As EventArgs) Handles pbBack.Click
         Try
-            g_LocalApplication.frmUserSplash.LoginStatus = False
-            g_LocalApplication.frmUserSplash.Show()
+            frmUserSplash.LoginStatus = False
+            frmUserSplash.Show()
             MyBase.Close()
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, g_ApplicationTitle)
+            MsgBox(ex.Message, MsgBoxStyle.Critical, ProgramTitle)
 
         End Try
     End Sub
@@ -529,7 +529,7 @@ Public Class frmBrowseProduct
 
 
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, g_ApplicationTitle)
+            MsgBox(ex.Message, MsgBoxStyle.Critical, ProgramTitle)
 
         End Try
     End Sub

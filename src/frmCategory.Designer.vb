@@ -78,7 +78,7 @@ Partial Class frmCategory
         '
         'ToolStripButtonNew
         '
-        Me.ToolStripButtonNew.Image = Global.DigitalInteractiveCatalogSoftware.Properties.Resources._New
+        Me.ToolStripButtonNew.Image = Global.My.Resources._New
         Me.ToolStripButtonNew.ImageTransparentColor = System.Drawing.Color.Black
         Me.ToolStripButtonNew.Name = "ToolStripButtonNew"
         Me.ToolStripButtonNew.Size = New System.Drawing.Size(35, 39)
@@ -93,7 +93,7 @@ Partial Class frmCategory
         'ToolStripButtonSave
         '
         Me.ToolStripButtonSave.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.ToolStripButtonSave.Image = Global.DigitalInteractiveCatalogSoftware.Properties.Resources.Save
+        Me.ToolStripButtonSave.Image = Global.My.Resources.Save
         Me.ToolStripButtonSave.ImageTransparentColor = System.Drawing.Color.Black
         Me.ToolStripButtonSave.Name = "ToolStripButtonSave"
         Me.ToolStripButtonSave.Size = New System.Drawing.Size(34, 39)
@@ -107,7 +107,7 @@ Partial Class frmCategory
         '
         'ToolStripButtonDelete
         '
-        Me.ToolStripButtonDelete.Image = Global.DigitalInteractiveCatalogSoftware.Properties.Resources.Delete
+        Me.ToolStripButtonDelete.Image = Global.My.Resources.Delete
         Me.ToolStripButtonDelete.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolStripButtonDelete.Name = "ToolStripButtonDelete"
         Me.ToolStripButtonDelete.Size = New System.Drawing.Size(44, 39)
@@ -139,7 +139,7 @@ Partial Class frmCategory
         'ToolStripButton1
         '
         Me.ToolStripButton1.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.ToolStripButton1.Image = Global.DigitalInteractiveCatalogSoftware.Properties.Resources.Search2
+        Me.ToolStripButton1.Image = Global.My.Resources.Search2
         Me.ToolStripButton1.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolStripButton1.Name = "ToolStripButton1"
         Me.ToolStripButton1.Size = New System.Drawing.Size(24, 39)
@@ -150,7 +150,7 @@ Partial Class frmCategory
         Me.ToolStripButtonClear.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
         Me.ToolStripButtonClear.Font = New System.Drawing.Font("Microsoft Sans Serif", 18.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.ToolStripButtonClear.ForeColor = System.Drawing.Color.FromArgb(CType(CType(115, Byte), Integer), CType(CType(32, Byte), Integer), CType(CType(164, Byte), Integer))
-        Me.ToolStripButtonClear.Image = Global.DigitalInteractiveCatalogSoftware.Properties.Resources.Clear2
+        Me.ToolStripButtonClear.Image = Global.My.Resources.Clear2
         Me.ToolStripButtonClear.ImageTransparentColor = System.Drawing.Color.Transparent
         Me.ToolStripButtonClear.Name = "ToolStripButtonClear"
         Me.ToolStripButtonClear.Size = New System.Drawing.Size(24, 39)
@@ -165,7 +165,7 @@ Partial Class frmCategory
         'ToolStripButtonClose
         '
         Me.ToolStripButtonClose.Alignment = System.Windows.Forms.ToolStripItemAlignment.Right
-        Me.ToolStripButtonClose.Image = Global.DigitalInteractiveCatalogSoftware.Properties.Resources.close
+        Me.ToolStripButtonClose.Image = Global.My.Resources.close
         Me.ToolStripButtonClose.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolStripButtonClose.Name = "ToolStripButtonClose"
         Me.ToolStripButtonClose.Size = New System.Drawing.Size(40, 39)
@@ -286,7 +286,7 @@ Partial Class frmCategory
         '
         Me.img_logo.BackColor = System.Drawing.Color.Transparent
         Me.img_logo.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.img_logo.Image = Global.DigitalInteractiveCatalogSoftware.Properties.Resources.No_Image11
+        Me.img_logo.Image = Global.My.Resources.No_Image11
         Me.img_logo.ImageLocation = ""
         Me.img_logo.Location = New System.Drawing.Point(144, 410)
         Me.img_logo.Name = "img_logo"
@@ -320,7 +320,7 @@ Partial Class frmCategory
         '
         Me.pic_sub.BackColor = System.Drawing.Color.Transparent
         Me.pic_sub.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
-        Me.pic_sub.Image = Global.DigitalInteractiveCatalogSoftware.Properties.Resources.Category
+        Me.pic_sub.Image = Global.My.Resources.Category
         Me.pic_sub.Location = New System.Drawing.Point(36, 9)
         Me.pic_sub.Name = "pic_sub"
         Me.pic_sub.Size = New System.Drawing.Size(35, 35)

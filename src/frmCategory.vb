@@ -87,7 +87,7 @@ Public Class frmCategory
             CatID = clsDataStore.Access.InsertStatement("insert into tbl_Category (Category_Desc, Category_img, Category_Active) values('" & cat_desc & "', '" & cat_file & "', " & CInt(txt_active.CheckState) & ")")
 
             'save image in db
-            fs.Save("Category", CatID)
+            fs.Save("Categories", CatID)
 
             MsgBox("Record successfully saved.", MsgBoxStyle.Information, "CirSys")
             wp_Fill()
@@ -101,7 +101,7 @@ Public Class frmCategory
         Try
 
             img_logo.ImageLocation = ""
-            img_logo.Image = DigitalInteractiveCatalogSoftware.Properties.Resources.No_Image
+            img_logo.Image = My.Resources.No_Image
             lbl_Device.Text = ""
             txt_desc.Text = ""
 
@@ -146,7 +146,7 @@ Public Class frmCategory
 
             ' Caption rows are read before the delete below removes them. After that delete, their
             ' file names could no longer be looked up by Category_ID.
-            strDelete = "select Caption_Image from tbl_Caption where Category_ID = " & CatID
+            strDelete = "select CaptionID, Caption_Image, Cap_Capture_key, Cap_cont_image from tbl_Caption where Category_ID = " & CatID
             dt = clsDataStore.Access.FillStatement(strDelete)
 
             strDelete = "delete tbl_Caption where Category_ID = " & CatID
@@ -158,7 +158,7 @@ Public Class frmCategory
             fs.DeleteFile()
 
             'save image in db
-            fs.Save("Category", CatID)
+            fs.Save("Categories", CatID)
 
             'delete sub categories
             For Each dr As DataRow In dt.Rows
@@ -207,7 +207,7 @@ Public Class frmCategory
             clsDataStore.Access.UpdateStatement("update tbl_Category set Category_Desc = '" & cat_desc & "', Category_img = '" & cat_file & "', Category_Active = " & CInt(txt_active.CheckState) & " where Category_ID=" & CatID)
 
             'save image in db
-            fs.Save("Category", CatID)
+            fs.Save("Categories", CatID)
 
             MsgBox("Record successfully saved.", MsgBoxStyle.Information, "CirSys")
             wp_Fill()
@@ -259,7 +259,7 @@ Public Class frmCategory
 
                 ' When no picture is stored, the placeholder image set by wp_Clear stays in place.
                 If (IsDBNull(dsRetrieve.Rows(0)("Category_img")) = False) AndAlso (dsRetrieve.Rows(0)("Category_img") <> "") Then
-                    Dim filename As String = fs.RetrieveFile(CStr(dsRetrieve.Rows(0)("Category_img")), "Category", CatID)
+                    Dim filename As String = fs.RetrieveFile(CStr(dsRetrieve.Rows(0)("Category_img")), "Categories", CatID)
                     img_logo.ImageLocation = filename
                 End If
             End If
@@ -375,9 +375,9 @@ Public Class frmCategory
 
     Private Sub setColor()
         Try
-            Me.BackColor = BackColor1
+            Me.BackColor = B6S7NImqL
 
-            Me.ToolStrip1.BackColor = BackColor1
+            Me.ToolStrip1.BackColor = B6S7NImqL
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "CirSys")
@@ -389,8 +389,8 @@ Public Class frmCategory
     Private Sub frmCategory_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         Try
             CatID = 0
-            ' Both closing events reset the ID and clear the reference held in frmLookUpCategory.
-            frmLookUpCategory.frm_main_Instance = Nothing
+            ' Both closing events reset the ID and clear the reference held in GlobalVariables.frmCategory.
+            GlobalVariables.frmCategory = Nothing
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "CirSys")
         End Try
@@ -453,7 +453,7 @@ Public Class frmCategory
         End Try
     End Sub
 
-    Private Sub DataView_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub DataView_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataView.CellDoubleClick
         Try
             If DataView.RowCount > 0 Then
                 wp_Clear()
@@ -469,7 +469,7 @@ Public Class frmCategory
     Private Sub frmCategory_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         Try
             CatID = 0
-            frmLookUpCategory.frm_main_Instance = Nothing
+            GlobalVariables.frmCategory = Nothing
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "CirSys")
         End Try
@@ -499,7 +499,7 @@ Public Class frmCategory
 
     End Sub
 
-    Private Sub DataView_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub DataView_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DataView.KeyDown
         Try
             If DataView.RowCount > 0 Then
                 CatID = CInt(DataView.Item(0, DataView.CurrentRow.Index).Value)
@@ -545,7 +545,7 @@ Public Class frmCategory
 
                 'delete file
                 fs.DeleteFile()
-                img_logo.Image = DigitalInteractiveCatalogSoftware.Properties.Resources.No_Image
+                img_logo.Image = My.Resources.No_Image
             End If
 
         Catch ex As Exception
@@ -577,7 +577,7 @@ Public Class frmCategory
         Return valid
     End Function
 
-    Private Sub ToolStripTextBox1_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripTextBox1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripTextBox1.Click
         Try
             ' The placeholder is cleared only on the first click, while Tag is still 0.
             If ToolStripTextBox1.Tag = 0 Then
@@ -606,7 +606,7 @@ Public Class frmCategory
             Me.Cursor = Cursors.WaitCursor
 
             If ToolStripTextBox1.Tag = 1 Then
-                Dim strSelect As String = "Select *,1 as slct from tbl_Category where "
+                Dim strSelect As String = "Select *,1 as slct from tbl_Category WHERE 1 = 1 "
                 cCriteria.BaseQuery = strSelect
 
                 If ToolStripTextBox1.Text = "" Then
@@ -640,7 +640,7 @@ Public Class frmCategory
         End Try
     End Sub
 
-    Private Sub ToolStripTextBox1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub ToolStripTextBox1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ToolStripTextBox1.KeyDown
         If e.KeyCode = Keys.Enter Then
             CategorySearch()
         End If

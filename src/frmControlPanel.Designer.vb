@@ -192,7 +192,7 @@ Partial Class frmControlPanel
         'SrcImage
         '
         Me.SrcImage.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.SrcImage.Image = Global.DigitalInteractiveCatalogSoftware.Properties.Resources.picScrImage1_Image
+        Me.SrcImage.Image = Global.My.Resources.picScrImage1_Image
         Me.SrcImage.ImageLocation = ""
         Me.SrcImage.Location = New System.Drawing.Point(157, 65)
         Me.SrcImage.Name = "SrcImage"
@@ -720,7 +720,7 @@ Partial Class frmControlPanel
         'PictureBox1
         '
         Me.PictureBox1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.PictureBox1.Image = Global.DigitalInteractiveCatalogSoftware.Properties.Resources.PictureBox1_Image
+        Me.PictureBox1.Image = Global.My.Resources.PictureBox1_Image
         Me.PictureBox1.ImageLocation = ""
         Me.PictureBox1.Location = New System.Drawing.Point(157, 65)
         Me.PictureBox1.Name = "PictureBox1"

@@ -16,15 +16,15 @@ Public Class frmControlPanel
         Try
             Me.Close()
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, gmsCaption)
+            MsgBox(ex.Message, MsgBoxStyle.Critical, ProgramTitle)
         End Try
     End Sub
 
     Private Sub frmControlPanel_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         Try
-            gfrmMain.m_oCurrentForm = Nothing
+            GlobalVariables.frmControlPanel = Nothing
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, gmsCaption)
+            MsgBox(ex.Message, MsgBoxStyle.Critical, ProgramTitle)
         End Try
     End Sub
 
@@ -32,7 +32,7 @@ Public Class frmControlPanel
         Try
             Call DisplayCurrentUserDetails()
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, gmsCaption)
+            MsgBox(ex.Message, MsgBoxStyle.Critical, ProgramTitle)
         End Try
     End Sub
 
@@ -46,9 +46,9 @@ Public Class frmControlPanel
             ' The in-memory settings are updated as well, so the rest of the application sees the
             ' new folder without reading it back.
             gobjUserSettings.SetCatalogLocation(strCUSTOMERName)
-            MsgBox("Updated Successfully......!", MsgBoxStyle.Information, gmsCaption)
+            MsgBox("Updated Successfully......!", MsgBoxStyle.Information, ProgramTitle)
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, gmsCaption)
+            MsgBox(ex.Message, MsgBoxStyle.Critical, ProgramTitle)
         End Try
     End Sub
 
@@ -59,10 +59,10 @@ Public Class frmControlPanel
             ' The currency lives in the row with NO_ACTIVE_SCHEMA = 2. Quotes are doubled as for
             ' the folder.
             clsDataStore.Access.UpdateStatement("Update SM_USER_PROFILE set [VATREGNUM] = '" & strCurrencyName.Replace("'", "''") & "' where NO_ACTIVE_SCHEMA = " & 2)
-            gobjUserSettings.Currency = strCurrencyName
-            MsgBox("Updated Successfully......!", vbInformation, gmsCaption)
+            Currency = strCurrencyName
+            MsgBox("Updated Successfully......!", vbInformation, ProgramTitle)
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, gmsCaption)
+            MsgBox(ex.Message, MsgBoxStyle.Critical, ProgramTitle)
         End Try
     End Sub
 
@@ -72,9 +72,9 @@ Public Class frmControlPanel
             strFolder = Me.txtObjectlocation.Text
             ' Unlike the shared rows, this value is keyed by the current user's profile id.
             clsDataStore.Access.UpdateStatement("Update [SM_USER_PROFILE] set [CRUCATLOC] = '" & strFolder.Replace("'", "''") & "' where USERPROID = " & giUserProfileId)
-            MsgBox("Updated Successfully......!", vbInformation, gmsCaption)
+            MsgBox("Updated Successfully......!", vbInformation, ProgramTitle)
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, gmsCaption)
+            MsgBox(ex.Message, MsgBoxStyle.Critical, ProgramTitle)
         End Try
     End Sub
 
@@ -85,7 +85,7 @@ Public Class frmControlPanel
             Call DisplayCompanylogo()
             Call FillFolderAttributes()
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, gmsCaption)
+            MsgBox(ex.Message, MsgBoxStyle.Critical, ProgramTitle)
         End Try
     End Sub
 
@@ -95,7 +95,7 @@ Public Class frmControlPanel
             gstrAttributeName = clsDataStore.Access.GetSingleValue("Select CRUCATLOC from SM_USER_PROFILE where USERPROID = " & giUserProfileId)
             Me.txtObjectlocation.Text = IIf(IsDBNull(gstrAttributeName), "", gstrAttributeName)
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, gmsCaption)
+            MsgBox(ex.Message, MsgBoxStyle.Critical, ProgramTitle)
         End Try
     End Sub
 
@@ -106,8 +106,8 @@ Public Class frmControlPanel
 
             ' A profile id of 0 means no user is selected, so the built-in splash picture is
             ' shown.
-            If gobjCurrentUser.UserProfileId = 0 Then
-                Me.SrcImage.Image = Global.DigitalInteractiveCatalogSoftware.Properties.Resources.User_Splash
+            If giUserProfileId = 0 Then
+                Me.SrcImage.Image = Global.My.Resources.User_Splash
             Else
                 ' Get COMPANYLOGO
                 strImage = clsDataStore.Access.GetSingleValue("Select " & clsFieldParser.FieldIsNull("VATREGNUM", "") & " from SM_USER_PROFILE where NO_ACTIVE_SCHEMA = " & 4)
@@ -117,12 +117,12 @@ Public Class frmControlPanel
                     strImage = LobjImage.RetrieveFile(strImage, gmsCUSTOMER_TABLE_Name, 4)
                     Me.SrcImage.ImageLocation = strImage
                 Else ' No Data
-                    Me.SrcImage.Image = Global.DigitalInteractiveCatalogSoftware.Properties.Resources.User_Splash
+                    Me.SrcImage.Image = Global.My.Resources.User_Splash
                 End If
             End If
 
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, gmsCaption)
+            MsgBox(ex.Message, MsgBoxStyle.Critical, ProgramTitle)
         Finally
             Me.Cursor = Cursors.Arrow
         End Try
@@ -134,7 +134,7 @@ Public Class frmControlPanel
             strCUSTOMERName = clsDataStore.Access.GetSingleValue("Select " & clsFieldParser.FieldIsNull("VATREGNUM", "") & " from SM_USER_PROFILE where NO_ACTIVE_SCHEMA = " & 3)
             txtFolder.Text = IIf(IsDBNull(strCUSTOMERName), "", strCUSTOMERName)
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, gmsCaption)
+            MsgBox(ex.Message, MsgBoxStyle.Critical, ProgramTitle)
         End Try
     End Sub
 
@@ -224,12 +224,12 @@ Public Class frmControlPanel
                 sResultMessage = ("Path not found, unable to create folders in the specified location.")
             End If
             If bFolderCreated Then
-                MsgBox(sResultMessage, MsgBoxStyle.Information, gmsCaption)
+                MsgBox(sResultMessage, MsgBoxStyle.Information, ProgramTitle)
             Else
-                MsgBox(sResultMessage, MsgBoxStyle.Critical, gmsCaption)
+                MsgBox(sResultMessage, MsgBoxStyle.Critical, ProgramTitle)
             End If
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, gmsCaption)
+            MsgBox(ex.Message, MsgBoxStyle.Critical, ProgramTitle)
         End Try
     End Sub
 
@@ -242,7 +242,7 @@ Public Class frmControlPanel
                 Directory.CreateDirectory(sDirectory)
             End If
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, gmsCaption)
+            MsgBox(ex.Message, MsgBoxStyle.Critical, ProgramTitle)
         End Try
     End Sub
 
@@ -255,7 +255,7 @@ Public Class frmControlPanel
                 Directory.Delete(sDirectory)
             End If
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, gmsCaption)
+            MsgBox(ex.Message, MsgBoxStyle.Critical, ProgramTitle)
         End Try
     End Sub
 
@@ -276,7 +276,7 @@ Public Class frmControlPanel
                 File.Delete(fileName)
             End If
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, gmsCaption)
+            MsgBox(ex.Message, MsgBoxStyle.Critical, ProgramTitle)
         End Try
     End Sub
 
@@ -290,11 +290,11 @@ Public Class frmControlPanel
                 oFile.Dispose()
             Else
                 oFile.Dispose()
-                MsgBox("Not a valid Path to store Files", MsgBoxStyle.Critical, gmsCaption)
+                MsgBox("Not a valid Path to store Files", MsgBoxStyle.Critical, ProgramTitle)
             End If
 
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, gmsCaption)
+            MsgBox(ex.Message, MsgBoxStyle.Critical, ProgramTitle)
         Finally
         End Try
     End Sub
@@ -306,7 +306,7 @@ Public Class frmControlPanel
             ' The stored value is reloaded so the text box shows what was actually saved.
             Call DisplayCUSTOMERDetails()
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, gmsCaption)
+            MsgBox(ex.Message, MsgBoxStyle.Critical, ProgramTitle)
         End Try
     End Sub
 
@@ -324,14 +324,14 @@ Public Class frmControlPanel
             Call update_Currency()
             Call DisplayCurrency()
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, gmsCaption)
+            MsgBox(ex.Message, MsgBoxStyle.Critical, ProgramTitle)
         End Try
     End Sub
 
     Private Sub btnCupload_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
             Me.Cursor = Cursors.WaitCursor
-            If gobjCurrentUser.UserProfileId = 0 Then
+            If giUserProfileId = 0 Then
                 MsgBox("No user selected.", MsgBoxStyle.Information)
             Else
                 Dim dlg As New System.Windows.Forms.OpenFileDialog
@@ -345,7 +345,7 @@ Public Class frmControlPanel
                     ' The profile row is updated only for a png, jpg, jpeg or bmp file whose short
                     ' name ClsDMSFile does not already report as existing.
                     If wf_IsImageFile(strFilename) = True And LobjImage.wf_CheckFileExists(strShortFilename) = False Then
-                        clsDataStore.Access.UpdateStatement("UPDATE [SM_USER_PROFILE] SET [IMGSTRNAM] = '" & strShortFilename.Replace("'", "''") & "' where NO_ACTIVE_SCHEMA = " & 4)
+                        clsDataStore.Access.UpdateStatement("UPDATE [SM_USER_PROFILE] SET [VATREGNUM] = '" & strShortFilename.Replace("'", "''") & "' where NO_ACTIVE_SCHEMA = " & 4)
                     End If
                     Me.SrcImage.ImageLocation = strFilename
                     LobjImage.ChangeFile(strFilename)
@@ -355,12 +355,12 @@ Public Class frmControlPanel
                     LobjImage = New ClsDMSFile
                     LobjImage.RetrieveFile(strShortFilename, gmsCUSTOMER_TABLE_Name, 4)
                 Else
-                    MsgBox("No file selected.", MsgBoxStyle.Critical, gmsCaption)
+                    MsgBox("No file selected.", MsgBoxStyle.Critical, ProgramTitle)
                 End If
                 DisplayCompanylogo()
             End If
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, gmsCaption)
+            MsgBox(ex.Message, MsgBoxStyle.Critical, ProgramTitle)
         End Try
         ' This runs after any error too, because the Catch block handles every exception.
         Me.Cursor = Cursors.Arrow
@@ -384,7 +384,7 @@ Public Class frmControlPanel
                 Return functionReturnValue
             End If
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, gmsCaption)
+            MsgBox(ex.Message, MsgBoxStyle.Critical, ProgramTitle)
             Return functionReturnValue
         End Try
     End Function
@@ -392,28 +392,28 @@ Public Class frmControlPanel
     Private Sub btnCdelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
             Me.Cursor = Cursors.WaitCursor
-            If gobjCurrentUser.UserProfileId = 0 Then
+            If giUserProfileId = 0 Then
                 MsgBox("No user selected.", MsgBoxStyle.Information)
             Else
                 ' An empty ImageLocation means a built-in resource picture is showing, so there is
                 ' no uploaded file to delete.
                 If Me.SrcImage.ImageLocation = "" Then
-                    MsgBox("The image has not been uploaded yet." & vbCrLf & "It is not valid to delete the currently displayed image.", MsgBoxStyle.Exclamation, gmsCaption)
+                    MsgBox("The image has not been uploaded yet." & vbCrLf & "It is not valid to delete the currently displayed image.", MsgBoxStyle.Exclamation, ProgramTitle)
                 Else
                     Me.SrcImage.ImageLocation = ""
-                    clsDataStore.Access.UpdateStatement("UPDATE [SM_USER_PROFILE] SET NO_ACTIVE_SCHEMA = " & 4)
+                    clsDataStore.Access.UpdateStatement("UPDATE [SM_USER_PROFILE] SET [VATREGNUM] = '' WHERE NO_ACTIVE_SCHEMA = " & 4)
                     LobjImage.DeleteFile()
                     LobjImage.Save(gmsCUSTOMER_TABLE_Name, 4)
                     LobjImage = Nothing
                     LobjImage = New ClsDMSFile
-                    Me.SrcImage.Image = Global.DigitalInteractiveCatalogSoftware.Properties.Resources.No_Image
+                    Me.SrcImage.Image = Global.My.Resources.No_Image
                 End If
                 ' This always replaces the picture, including the No_Image one set just above,
                 ' with whatever the profile row now holds.
                 DisplayCompanylogo()
             End If
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, gmsCaption)
+            MsgBox(ex.Message, MsgBoxStyle.Critical, ProgramTitle)
         End Try
         Me.Cursor = Cursors.Arrow
     End Sub
@@ -423,7 +423,7 @@ Public Class frmControlPanel
             Call update_ObjectLocation()
             Call FillFolderAttributes()
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, gmsCaption)
+            MsgBox(ex.Message, MsgBoxStyle.Critical, ProgramTitle)
         End Try
     End Sub
 

@@ -19,7 +19,7 @@ Public Class frmDisplayScreenSaver
             INDX = 0
             DMSRoomId = 0
             PictureBox1.Image = Nothing
-            objScreenSaver = Nothing
+            GlobalVariables.frmDisplayScreenSaver = Nothing
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "DICS")
         End Try
@@ -87,14 +87,14 @@ Public Class frmDisplayScreenSaver
         Dim DMS As New ClsDMSFile
         Try
             If DT.Rows.Count > 0 Then
-                DMSPath = DMS.FetchDMSPath("103_MOVED_FILES\Room Photos", DMSRoomId)
+                DMSPath = DMS.FetchDMSPath(es8PJG3YF, DMSRoomId)
                 ' An empty path leaves both the image and INDX unchanged until a later tick
                 ' returns a path.
                 If DMSPath <> "" Then
                     ' INDX is shared with the built-in cycle below, so it must stay within 0 to
                     ' DT.Rows.Count - 1. For example, with three rooms the images shown are 0, 1,
                     ' 2, 0.
-                    PictureBox1.Image = Image.FromFile(DMSPath & "\" & DT.Rows(INDX)(0))
+                    PictureBox1.Image = Image.FromFile(DMSPath & IO.Path.DirectorySeparatorChar & DT.Rows(INDX)(0))
                     If DT.Rows.Count - 1 = INDX Then
                         INDX = 0
                     Else
@@ -104,13 +104,13 @@ Public Class frmDisplayScreenSaver
             Else
                 ' With no rooms, INDX cycles 0, 1, 2 through the three built-in images.
                 If INDX = 0 Then
-                    PictureBox1.Image = DigitalInteractiveCatalogSoftware.Properties.Resources.ScreenSaver11
+                    PictureBox1.Image = My.Resources.ScreenSaver11
                     INDX = 1
                 ElseIf INDX = 1 Then
-                    PictureBox1.Image = DigitalInteractiveCatalogSoftware.Properties.Resources.ScreenSaver21
+                    PictureBox1.Image = My.Resources.ScreenSaver21
                     INDX = 2
                 Else
-                    PictureBox1.Image = DigitalInteractiveCatalogSoftware.Properties.Resources.ScreenSaver31
+                    PictureBox1.Image = My.Resources.ScreenSaver31
                     INDX = 0
                 End If
             End If

@@ -55,7 +55,7 @@ Partial Class frmLoginAs
         'PictureBox1
         '
         Me.PictureBox1.BackColor = System.Drawing.Color.White
-        Me.PictureBox1.Image = Global.My.Resources.Resources.Admin_b
+        Me.PictureBox1.Image = Global.My.Resources.Admin_b
         Me.PictureBox1.ImageLocation = ""
         Me.PictureBox1.Location = New System.Drawing.Point(146, 128)
         Me.PictureBox1.Name = "PictureBox1"
@@ -79,7 +79,7 @@ Partial Class frmLoginAs
         'PictureBox2
         '
         Me.PictureBox2.BackColor = System.Drawing.Color.White
-        Me.PictureBox2.Image = Global.My.Resources.Resources.Catlog_b
+        Me.PictureBox2.Image = Global.My.Resources.Catlog_b
         Me.PictureBox2.ImageLocation = ""
         Me.PictureBox2.Location = New System.Drawing.Point(331, 128)
         Me.PictureBox2.Name = "PictureBox2"
@@ -125,7 +125,7 @@ Partial Class frmLoginAs
         '
         Me.PictureBox9.BackColor = System.Drawing.Color.Transparent
         Me.PictureBox9.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
-        Me.PictureBox9.Image = Global.My.Resources.Resources.PC2
+        Me.PictureBox9.Image = Global.My.Resources.PC2
         Me.PictureBox9.Location = New System.Drawing.Point(36, 9)
         Me.PictureBox9.Name = "PictureBox9"
         Me.PictureBox9.Size = New System.Drawing.Size(35, 35)

@@ -71,7 +71,7 @@ Partial Class frmMain
         Me.mnuMaster.BackColor = System.Drawing.Color.Gray
         Me.mnuMaster.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuCategory, Me.mnuProject, Me.mnuScreenSaver})
         Me.mnuMaster.ForeColor = System.Drawing.Color.White
-        Me.mnuMaster.Image = Global.DigitalInteractiveCatalogSoftware.Properties.Resources.Master_icon24_1
+        Me.mnuMaster.Image = Global.My.Resources.Master_icon24_1
         Me.mnuMaster.Name = "mnuMaster"
         Me.mnuMaster.Size = New System.Drawing.Size(90, 28)
         Me.mnuMaster.Text = "MASTER"
@@ -108,7 +108,7 @@ Partial Class frmMain
         '
         Me.mnuReport.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuSalesReceipts})
         Me.mnuReport.ForeColor = System.Drawing.Color.White
-        Me.mnuReport.Image = Global.DigitalInteractiveCatalogSoftware.Properties.Resources.Report_icon24
+        Me.mnuReport.Image = Global.My.Resources.Report_icon24
         Me.mnuReport.Name = "mnuReport"
         Me.mnuReport.Size = New System.Drawing.Size(96, 28)
         Me.mnuReport.Text = "Re&ports"
@@ -127,7 +127,7 @@ Partial Class frmMain
         Me.mnuAdmin.BackColor = System.Drawing.Color.Gray
         Me.mnuAdmin.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuUsers, Me.mnuConfigure})
         Me.mnuAdmin.ForeColor = System.Drawing.Color.White
-        Me.mnuAdmin.Image = Global.DigitalInteractiveCatalogSoftware.Properties.Resources.admin_icon24_3
+        Me.mnuAdmin.Image = Global.My.Resources.admin_icon24_3
         Me.mnuAdmin.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
         Me.mnuAdmin.Name = "mnuAdmin"
         Me.mnuAdmin.Size = New System.Drawing.Size(92, 28)
@@ -192,7 +192,7 @@ Partial Class frmMain
         '
         Me.mnuHelp.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuAbout, Me.mnuUserManual, Me.mnuHelpHotline})
         Me.mnuHelp.ForeColor = System.Drawing.Color.White
-        Me.mnuHelp.Image = Global.DigitalInteractiveCatalogSoftware.Properties.Resources.Help_icon24_1
+        Me.mnuHelp.Image = Global.My.Resources.Help_icon24_1
         Me.mnuHelp.Name = "mnuHelp"
         Me.mnuHelp.Size = New System.Drawing.Size(74, 28)
         Me.mnuHelp.Text = "HELP"
@@ -214,6 +214,9 @@ Partial Class frmMain
         Me.mnuUserManual.Name = "mnuUserManual"
         Me.mnuUserManual.Size = New System.Drawing.Size(144, 26)
         Me.mnuUserManual.Text = "HELP"
+        AddHandler Me.mnuUserManual.Click, AddressOf Me.mnuUserManual_Click
+        AddHandler Me.mnuUserManual.MouseEnter, AddressOf Me.mnuUserManual_MouseEnter
+        AddHandler Me.mnuUserManual.MouseLeave, AddressOf Me.mnuUserManual_MouseLeave
         '
         'mnuHelpHotline
         '
@@ -238,7 +241,7 @@ Partial Class frmMain
         'mnuMaximizeForm
         '
         Me.mnuMaximizeForm.ForeColor = System.Drawing.Color.White
-        Me.mnuMaximizeForm.Image = Global.DigitalInteractiveCatalogSoftware.Properties.Resources.Exit_icon24
+        Me.mnuMaximizeForm.Image = Global.My.Resources.Exit_icon24
         Me.mnuMaximizeForm.Name = "mnuMaximizeForm"
         Me.mnuMaximizeForm.Size = New System.Drawing.Size(66, 28)
         Me.mnuMaximizeForm.Text = "E&xit"

@@ -77,9 +77,9 @@ Partial Public Class frmMain
             tmrHasBackUp.Enabled = True
             Me.Text = "Cashier from " & GetGroupDescription() & " - " & GetCorrectedExpiryDate()
 
-            ' With licenseNumber -1 the periodic licence check never runs. UpdatingStatement also
+            ' With c_licenseStatus -1 the periodic licence check never runs. UpdatingStatement also
             ' keys the usage-time save on this timer, so that save is skipped too.
-            If licenseNumber = -1 Then
+            If c_licenseStatus = -1 Then
                 tmrHasBackUp.Enabled = False
             End If
 
@@ -299,11 +299,12 @@ Partial Public Class frmMain
             If dlgOpen.FileName <> "" Then
                 Dim zip As New ZipHelper
                 Dim strZipFile As String = dlgOpen.FileName
+                Dim strTemp As String = Path.Combine(Path.GetTempPath(), "CatalogRestoreTemp")
 
-                CreateFolder("C:\CatalogRestoreTemp")
-                zip.ExtractFilesFromZip(strZipFile, "C:\CatalogRestoreTemp", "")
+                CreateFolder(strTemp)
+                zip.ExtractFilesFromZip(strZipFile, strTemp, "")
 
-                File.Copy("C:\CatalogRestoreTemp\db\catalog.mdf", AppPath & "\db\catalog.mdf", True)
+                File.Copy(strTemp & "\db\catalog.mdf", AppPath & "\db\catalog.mdf", True)
 
                 ' The image folder is emptied and recreated so that images missing from the backup
                 ' do not survive the restore. Only the Products, Categories, ScreenSaver and
@@ -311,23 +312,23 @@ Partial Public Class frmMain
                 Directory.Delete(AppPath & "\Resources\Catalog", True)
                 Directory.CreateDirectory(AppPath & "\Resources\Catalog")
 
-                If Directory.Exists("C:\CatalogRestoreTemp\Resources\Catalog\Products") Then
-                    My.Computer.FileSystem.CopyDirectory("C:\CatalogRestoreTemp\Resources\Catalog\Products", AppPath & "\Resources\Catalog\Products", True)
+                If Directory.Exists(strTemp & "\Resources\Catalog\Products") Then
+                    My.Computer.FileSystem.CopyDirectory(strTemp & "\Resources\Catalog\Products", AppPath & "\Resources\Catalog\Products", True)
                 End If
 
-                If Directory.Exists("C:\CatalogRestoreTemp\Resources\Catalog\Categories") Then
-                    My.Computer.FileSystem.CopyDirectory("C:\CatalogRestoreTemp\Resources\Catalog\Categories", AppPath & "\Resources\Catalog\Categories", True)
+                If Directory.Exists(strTemp & "\Resources\Catalog\Categories") Then
+                    My.Computer.FileSystem.CopyDirectory(strTemp & "\Resources\Catalog\Categories", AppPath & "\Resources\Catalog\Categories", True)
                 End If
 
-                If Directory.Exists("C:\CatalogRestoreTemp\Resources\Catalog\ScreenSaver") Then
-                    My.Computer.FileSystem.CopyDirectory("C:\CatalogRestoreTemp\Resources\Catalog\ScreenSaver", AppPath & "\Resources\Catalog\ScreenSaver", True)
+                If Directory.Exists(strTemp & "\Resources\Catalog\ScreenSaver") Then
+                    My.Computer.FileSystem.CopyDirectory(strTemp & "\Resources\Catalog\ScreenSaver", AppPath & "\Resources\Catalog\ScreenSaver", True)
                 End If
 
-                If Directory.Exists("C:\CatalogRestoreTemp\Resources\Catalog\Videos") Then
-                    My.Computer.FileSystem.CopyDirectory("C:\CatalogRestoreTemp\Resources\Catalog\Videos", AppPath & "\Resources\Catalog\Videos", True)
+                If Directory.Exists(strTemp & "\Resources\Catalog\Videos") Then
+                    My.Computer.FileSystem.CopyDirectory(strTemp & "\Resources\Catalog\Videos", AppPath & "\Resources\Catalog\Videos", True)
                 End If
 
-                Directory.Delete("C:\CatalogRestoreTemp", True)
+                Directory.Delete(strTemp, True)
 
                 ' This is reached only after every copy above has succeeded, because any exception
                 ' jumps to the Catch first.
@@ -439,7 +440,7 @@ Partial Public Class frmMain
             End Try
 
             ' Usage time is saved only while the licence timer is running. It is not saved when
-            ' licenseNumber is -1 or after a licence check has stopped the timer.
+            ' c_licenseStatus is -1 or after a licence check has stopped the timer.
             If tmrHasBackUp.Enabled Then
                 Util.SaveUsageTime()
             End If
@@ -488,13 +489,13 @@ Partial Public Class frmMain
         Try
             ' Each child form is kept in mF so that only one copy is open. A second click brings
             ' the existing one to the front and maximises it.
-            If IsNothing(mF.frmCategory) Then
-                mF.frmCategory = New frmCategory
-                mF.frmCategory.MdiParent = Me
-                mF.frmCategory.Show()
+            If IsNothing(GlobalVariables.frmCategory) Then
+                GlobalVariables.frmCategory = New frmCategory
+                GlobalVariables.frmCategory.MdiParent = Me
+                GlobalVariables.frmCategory.Show()
             Else
-                mF.frmCategory.Focus()
-                mF.frmCategory.WindowState = FormWindowState.Maximized
+                GlobalVariables.frmCategory.Focus()
+                GlobalVariables.frmCategory.WindowState = FormWindowState.Maximized
             End If
         Catch ex As Exception
             MsgBox(ex.Message, vbCritical, ProgramTitle)
@@ -503,13 +504,13 @@ Partial Public Class frmMain
 
     Private Sub mnuProduct_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
-            If IsNothing(mF.frmProduct) Then
-                mF.frmProduct = New frmProduct
-                mF.frmProduct.MdiParent = Me
-                mF.frmProduct.Show()
+            If IsNothing(GlobalVariables.frmProduct) Then
+                GlobalVariables.frmProduct = New frmProduct
+                GlobalVariables.frmProduct.MdiParent = Me
+                GlobalVariables.frmProduct.Show()
             Else
-                mF.frmProduct.Focus()
-                mF.frmProduct.WindowState = FormWindowState.Maximized
+                GlobalVariables.frmProduct.Focus()
+                GlobalVariables.frmProduct.WindowState = FormWindowState.Maximized
             End If
         Catch ex As Exception
             MsgBox(ex.Message, vbCritical, ProgramTitle)
@@ -518,13 +519,13 @@ Partial Public Class frmMain
 
     Private Sub mnuScreenSaver_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
-            If IsNothing(mF.frmScreenSaver) Then
-                mF.frmScreenSaver = New frmScreenSaver
-                mF.frmScreenSaver.MdiParent = Me
-                mF.frmScreenSaver.Show()
+            If IsNothing(GlobalVariables.frmScreenSaver) Then
+                GlobalVariables.frmScreenSaver = New frmScreenSaver
+                GlobalVariables.frmScreenSaver.MdiParent = Me
+                GlobalVariables.frmScreenSaver.Show()
             Else
-                mF.frmScreenSaver.Focus()
-                mF.frmScreenSaver.WindowState = FormWindowState.Maximized
+                GlobalVariables.frmScreenSaver.Focus()
+                GlobalVariables.frmScreenSaver.WindowState = FormWindowState.Maximized
             End If
         Catch ex As Exception
             MsgBox(ex.Message, vbCritical, ProgramTitle)
@@ -564,13 +565,13 @@ Partial Public Class frmMain
 
     Private Sub mnuReport_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
-            If IsNothing(mF.frmReports) Then
-                mF.frmReports = New frmReports
-                mF.frmReports.MdiParent = Me
-                mF.frmReports.Show()
+            If IsNothing(GlobalVariables.frmReports) Then
+                GlobalVariables.frmReports = New frmReports
+                GlobalVariables.frmReports.MdiParent = Me
+                GlobalVariables.frmReports.Show()
             Else
-                mF.frmReports.Focus()
-                mF.frmReports.WindowState = FormWindowState.Maximized
+                GlobalVariables.frmReports.Focus()
+                GlobalVariables.frmReports.WindowState = FormWindowState.Maximized
             End If
         Catch ex As Exception
             MsgBox(ex.Message, vbCritical, ProgramTitle)
@@ -584,13 +585,13 @@ Partial Public Class frmMain
 
     Private Sub mnuAddNewUser_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
-            If IsNothing(mF.frmManageUser) Then
-                mF.frmManageUser = New frmControlPanel
-                mF.frmManageUser.MdiParent = Me
-                mF.frmManageUser.Show()
+            If IsNothing(GlobalVariables.frmControlPanel) Then
+                GlobalVariables.frmControlPanel = New frmControlPanel
+                GlobalVariables.frmControlPanel.MdiParent = Me
+                GlobalVariables.frmControlPanel.Show()
             Else
-                mF.frmManageUser.Focus()
-                mF.frmManageUser.WindowState = FormWindowState.Maximized
+                GlobalVariables.frmControlPanel.Focus()
+                GlobalVariables.frmControlPanel.WindowState = FormWindowState.Maximized
             End If
         Catch ex As Exception
             MsgBox(ex.Message, vbCritical, ProgramTitle)
@@ -628,7 +629,7 @@ Partial Public Class frmMain
     Private Sub mnuLogout_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
             WriteUserLog(UserLogType.Logout)
-            ClearCurrentUser()
+            ClearLogin()
             MainFormInstance.Show()
             Close()
         Catch ex As Exception

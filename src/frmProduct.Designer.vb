@@ -100,7 +100,7 @@ Partial Class frmProduct
         '
         'tsbNew
         '
-        Me.tsbNew.Image = My.Resources.Resources._New
+        Me.tsbNew.Image = My.Resources._New
         Me.tsbNew.ImageTransparentColor = System.Drawing.Color.Black
         Me.tsbNew.Name = "tsbNew"
         Me.tsbNew.Size = New System.Drawing.Size(35, 39)
@@ -115,7 +115,7 @@ Partial Class frmProduct
         '
         'tsbSave
         '
-        Me.tsbSave.Image = My.Resources.Resources.Save
+        Me.tsbSave.Image = My.Resources.Save
         Me.tsbSave.ImageTransparentColor = System.Drawing.Color.Black
         Me.tsbSave.Name = "tsbSave"
         Me.tsbSave.Size = New System.Drawing.Size(35, 39)
@@ -131,7 +131,7 @@ Partial Class frmProduct
         'tsbDelete
         '
         Me.tsbDelete.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.tsbDelete.Image = My.Resources.Resources.Delete
+        Me.tsbDelete.Image = My.Resources.Delete
         Me.tsbDelete.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.tsbDelete.Name = "tsbDelete"
         Me.tsbDelete.Size = New System.Drawing.Size(44, 39)
@@ -156,6 +156,8 @@ Partial Class frmProduct
         Me.tstSearch.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.tstSearch.ForeColor = System.Drawing.Color.Gray
         Me.tstSearch.Name = "tstSearch"
+        AddHandler Me.tstSearch.Enter, AddressOf Me.tstSearch_Enter
+        AddHandler Me.tstSearch.KeyDown, AddressOf Me.tstSearch_KeyDown
         Me.tstSearch.Size = New System.Drawing.Size(250, 42)
         Me.tstSearch.Tag = "0"
         Me.tstSearch.Text = "Ara     "
@@ -164,7 +166,7 @@ Partial Class frmProduct
         'tsbSearch
         '
         Me.tsbSearch.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.tsbSearch.Image = My.Resources.Resources.Search2
+        Me.tsbSearch.Image = My.Resources.Search2
         Me.tsbSearch.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.tsbSearch.Name = "tsbSearch"
         Me.tsbSearch.Size = New System.Drawing.Size(24, 39)
@@ -174,7 +176,7 @@ Partial Class frmProduct
         'tsbClearSearch
         '
         Me.tsbClearSearch.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.tsbClearSearch.Image = My.Resources.Resources.Clear2
+        Me.tsbClearSearch.Image = My.Resources.Clear2
         Me.tsbClearSearch.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.tsbClearSearch.Name = "tsbClearSearch"
         Me.tsbClearSearch.Size = New System.Drawing.Size(24, 39)
@@ -189,7 +191,7 @@ Partial Class frmProduct
         'tsbExit
         '
         Me.tsbExit.Alignment = System.Windows.Forms.ToolStripItemAlignment.Right
-        Me.tsbExit.Image = My.Resources.Resources.close
+        Me.tsbExit.Image = My.Resources.close
         Me.tsbExit.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.tsbExit.Name = "tsbExit"
         Me.tsbExit.Size = New System.Drawing.Size(40, 39)
@@ -225,6 +227,8 @@ Partial Class frmProduct
         Me.dgvProducts.Location = New System.Drawing.Point(33, 120)
         Me.dgvProducts.MultiSelect = False
         Me.dgvProducts.Name = "dgvProducts"
+        AddHandler Me.dgvProducts.CellClick, AddressOf Me.dgvProducts_CellClick
+        AddHandler Me.dgvProducts.KeyUp, AddressOf Me.dgvProducts_KeyUp
         Me.dgvProducts.ReadOnly = True
         Me.dgvProducts.RowHeadersVisible = False
         DataGridViewCellStyle4.BackColor = System.Drawing.Color.White
@@ -284,7 +288,7 @@ Partial Class frmProduct
         '
         Me.picImage1.BackColor = System.Drawing.Color.Transparent
         Me.picImage1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.picImage1.Image = My.Resources.Resources.picProImage1_Image
+        Me.picImage1.Image = My.Resources.picProImage1_Image
         Me.picImage1.ImageLocation = ""
         Me.picImage1.Location = New System.Drawing.Point(616, 317)
         Me.picImage1.Name = "picImage1"
@@ -416,7 +420,7 @@ Partial Class frmProduct
         'picImage2
         '
         Me.picImage2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.picImage2.Image = My.Resources.Resources.picProImage2_Image
+        Me.picImage2.Image = My.Resources.picProImage2_Image
         Me.picImage2.ImageLocation = ""
         Me.picImage2.Location = New System.Drawing.Point(616, 413)
         Me.picImage2.Name = "picImage2"
@@ -429,7 +433,7 @@ Partial Class frmProduct
         'picImage3
         '
         Me.picImage3.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.picImage3.Image = My.Resources.Resources.picProImage3_Image
+        Me.picImage3.Image = My.Resources.picProImage3_Image
         Me.picImage3.ImageLocation = ""
         Me.picImage3.Location = New System.Drawing.Point(616, 509)
         Me.picImage3.Name = "picImage3"
@@ -546,7 +550,7 @@ Partial Class frmProduct
         '
         Me.picHeader.BackColor = System.Drawing.Color.Transparent
         Me.picHeader.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
-        Me.picHeader.Image = My.Resources.Resources.Product
+        Me.picHeader.Image = My.Resources.Product
         Me.picHeader.Location = New System.Drawing.Point(33, 11)
         Me.picHeader.Name = "picHeader"
         Me.picHeader.Size = New System.Drawing.Size(35, 35)

@@ -448,10 +448,10 @@ Public Class frmProduct
     Private Sub SaveRecord()
 
         Try
-            If ClsTrialInfo.LicenseStatus = 0 And mProductId = 0 AndAlso CLng(clsDataStore.Access.GetSingleValue("select count(Urun_ID) from Urun")) >= ClsTrialInfo.RecordLimit Then
-                If MsgBox(ClsMsg.GetMessage(9564) & ClsTrialInfo.RecordLimit & ClsMsg.GetMessage(27012), MsgBoxStyle.YesNo Or vbCritical, ClsMsg.GetMessage(48)) = vbYes Then
+            If c_licenseStatus = 0 And mProductId = 0 AndAlso CLng(clsDataStore.Access.GetSingleValue("select count(Urun_ID) from Urun")) >= c_maxNumDataGroup Then
+                If MsgBox(ClsMsg.GetMessage(9564) & c_maxNumDataGroup & ClsMsg.GetMessage(27012), MsgBoxStyle.YesNo Or vbCritical, ClsMsg.GetMessage(48)) = vbYes Then
 
-                    Dim Query As String = ClsMsg.GetMessage(27300) & Class_Standart.gQueryParserPro() & ClsMsg.GetMessage(10116)
+                    Dim Query As String = ClsMsg.GetMessage(27300) & RegistrationID & ClsMsg.GetMessage(10116)
                     Me.Cursor = Cursors.WaitCursor
 
                     Call OpenLink(Query)
@@ -502,8 +502,8 @@ Public Class frmProduct
 
     Private Sub ApplyColors()
         Try
-            Me.BackColor = Class_Standart.mvarForm
-            tsMain.BackColor = Class_Standart.mvarForm
+            Me.BackColor = B6S7NImqL
+            tsMain.BackColor = B6S7NImqL
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, ClsMsg.GetMessage(48))
@@ -513,7 +513,7 @@ Public Class frmProduct
     Private Sub frmProduct_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
         Try
             mProductId = 0
-            frmMaster.gFrmProduct = Nothing
+            GlobalVariables.frmProduct = Nothing
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, ClsMsg.GetMessage(48))
         End Try
@@ -614,7 +614,7 @@ Public Class frmProduct
     Private Sub frmProduct_Closing(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         Try
             mProductId = 0
-            frmMaster.gFrmProduct = Nothing
+            GlobalVariables.frmProduct = Nothing
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, ClsMsg.GetMessage(48))
         End Try
@@ -763,7 +763,7 @@ Public Class frmProduct
 
                 If tstSearch.Text = "" Then
                     Me.errProvider.SetError(tsMain, "")
-                ElseIf Class_Standart.HasInvalidCharacters(tstSearch.Text) Then
+                ElseIf validateCharInput(tstSearch.Text) Then
                     Me.errProvider.SetError(tsMain, ClsMsg.GetMessage(10960))
                     Exit Sub
                 Else
@@ -889,12 +889,12 @@ Public Class frmProduct
     Private Sub btnCategory_Click(sender As Object, e As EventArgs)
         Try
 
-            If IsNothing(frmMaster.gFrmCategory) Then
-                frmMaster.gFrmCategory = New frmCategory()
-                frmMaster.gFrmCategory.MdiParent = Class_Standart.gMdiParent
-                frmMaster.gFrmCategory.Show()
+            If IsNothing(GlobalVariables.frmCategory) Then
+                GlobalVariables.frmCategory = New frmCategory()
+                GlobalVariables.frmCategory.MdiParent = MainFormInstance
+                GlobalVariables.frmCategory.Show()
             Else
-                frmMaster.gFrmCategory.Focus()
+                GlobalVariables.frmCategory.Focus()
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, ClsMsg.GetMessage(48))

@@ -196,7 +196,7 @@ Partial Class frmReports
         '
         Me.tsbExit.Alignment = System.Windows.Forms.ToolStripItemAlignment.Right
         Me.tsbExit.ForeColor = System.Drawing.Color.Black
-        Me.tsbExit.Image = Global.DigitalInteractiveCatalogSoftware.Properties.Resources.close
+        Me.tsbExit.Image = Global.My.Resources.close
         Me.tsbExit.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.tsbExit.Name = "tsbExit"
         Me.tsbExit.Size = New System.Drawing.Size(40, 32)
@@ -206,7 +206,7 @@ Partial Class frmReports
         '
         'tsbExportToExcel
         '
-        Me.tsbExportToExcel.Image = Global.DigitalInteractiveCatalogSoftware.Properties.Resources.tsbExportToExcel_Image
+        Me.tsbExportToExcel.Image = Global.My.Resources.tsbExportToExcel_Image
         Me.tsbExportToExcel.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.tsbExportToExcel.Name = "tsbExportToExcel"
         Me.tsbExportToExcel.Size = New System.Drawing.Size(89, 32)
@@ -217,7 +217,7 @@ Partial Class frmReports
         'tsbOption
         '
         Me.tsbOption.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.tsmuiFilter, Me.tsmuiCollapseAllGroups, Me.tsmuiRowSummary})
-        Me.tsbOption.Image = Global.DigitalInteractiveCatalogSoftware.Properties.Resources.options
+        Me.tsbOption.Image = Global.My.Resources.options
         Me.tsbOption.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.tsbOption.Name = "tsbOption"
         Me.tsbOption.Size = New System.Drawing.Size(62, 32)
@@ -518,7 +518,7 @@ Partial Class frmReports
         '
         Me.logoPicture.BackColor = System.Drawing.Color.Transparent
         Me.logoPicture.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
-        Me.logoPicture.Image = Global.DigitalInteractiveCatalogSoftware.Properties.Resources.reports
+        Me.logoPicture.Image = Global.My.Resources.reports
         Me.logoPicture.Location = New System.Drawing.Point(33, 11)
         Me.logoPicture.Name = "logoPicture"
         Me.logoPicture.Size = New System.Drawing.Size(35, 35)

@@ -6,7 +6,7 @@ Partial Public Class frmReports
 
     Private Sub ReportsForm_Load(sender As Object, e As EventArgs) Handles Me.Load
         Try
-            Me.Icon = DigitalInteractiveCatalogSoftware.Properties.Resources.program
+            Me.Icon = My.Resources.program
             Me.Cursor = Cursors.WaitCursor
 
             vytvorStromTimov()
@@ -60,7 +60,7 @@ Partial Public Class frmReports
 
     Private Sub ReportsForm_FormClosing(sender As Object, e As CancelEventArgs) Handles Me.Closing
         Try
-            openedForms.closingReportsProgramCatalog = Nothing
+            GlobalVariables.frmReports = Nothing
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "asistent")
         End Try

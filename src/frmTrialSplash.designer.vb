@@ -229,7 +229,7 @@ Partial Class frmTrialSplash
         Me.AutoScaleDimensions = New System.Drawing.SizeF(8.0!, 17.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.White
-        Me.BackgroundImage = Global.DigitalInteractiveCatalogSoftware.Properties.Resources.I_Agree1
+        Me.BackgroundImage = Global.My.Resources.I_Agree1
         Me.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Center
         Me.ClientSize = New System.Drawing.Size(512, 323)
         Me.ControlBox = False

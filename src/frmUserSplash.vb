@@ -26,7 +26,7 @@ Public Class frmUserSplash
             ' Each activation restarts the 2.5-second wait before the next form opens.
             Timer1.Enabled = True
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, gc_AppName)
+            MsgBox(ex.Message, MsgBoxStyle.Critical, ProgramTitle)
         End Try
     End Sub
 
@@ -63,21 +63,21 @@ Public Class frmUserSplash
             If LoginStatus Then
                 ' The browser form is kept in a shared global, so an existing instance is shown
                 ' again rather than built anew.
-                If IsNothing(myglobal.MyGlobalVariables.frmBrowseCategory) Then
-                    myglobal.MyGlobalVariables.frmBrowseCategory = New frmBrowseCategory
-                    myglobal.MyGlobalVariables.frmBrowseCategory.Show()
-                    myglobal.MyGlobalVariables.frmBrowseCategory.WindowState = FormWindowState.Maximized
+                If IsNothing(GlobalVariables.frmBrowseCategory) Then
+                    GlobalVariables.frmBrowseCategory = New frmBrowseCategory
+                    GlobalVariables.frmBrowseCategory.Show()
+                    GlobalVariables.frmBrowseCategory.WindowState = FormWindowState.Maximized
                 Else
-                    myglobal.MyGlobalVariables.frmBrowseCategory.Show()
+                    GlobalVariables.frmBrowseCategory.Show()
                 End If
 
             Else
                 ' The screen saver is only created when no instance exists; an existing one is
                 ' left as it is.
-                If IsNothing(myglobal.MyGlobalVariables.frm_DisplayScreenSaver) Then
-                    myglobal.MyGlobalVariables.frm_DisplayScreenSaver = New frmDisplayScreenSaver
-                    myglobal.MyGlobalVariables.frm_DisplayScreenSaver.Show()
-                    myglobal.MyGlobalVariables.frm_DisplayScreenSaver.WindowState = FormWindowState.Maximized
+                If IsNothing(GlobalVariables.frmDisplayScreenSaver) Then
+                    GlobalVariables.frmDisplayScreenSaver = New frmDisplayScreenSaver
+                    GlobalVariables.frmDisplayScreenSaver.Show()
+                    GlobalVariables.frmDisplayScreenSaver.WindowState = FormWindowState.Maximized
                 End If
 
             End If
@@ -87,7 +87,7 @@ Public Class frmUserSplash
             Timer1.Enabled = False
             Me.Close()
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, gc_AppName)
+            MsgBox(ex.Message, MsgBoxStyle.Critical, ProgramTitle)
         End Try
     End Sub
 
@@ -102,15 +102,15 @@ Public Class frmUserSplash
 
             ' The form takes the full bounds of frmMain.Screen, matching its borderless, maximized
             ' layout.
-            Me.Height = frmMain.Screen.Bounds.Height
-            Me.Width = frmMain.Screen.Bounds.Width
+            Me.Height = My.Computer.Screen.Bounds.Height
+            Me.Width = My.Computer.Screen.Bounds.Width
 
 
             wp_Fill()
 
 
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, gc_AppName)
+            MsgBox(ex.Message, MsgBoxStyle.Critical, ProgramTitle)
         End Try
     End Sub
 
@@ -145,7 +145,7 @@ Public Class frmUserSplash
 
             End If
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, gc_AppName)
+            MsgBox(ex.Message, MsgBoxStyle.Critical, ProgramTitle)
         End Try
     End Sub
 End Class

@@ -49,7 +49,7 @@ Partial Class frmWelcomeSplash
         Me.AutoScaleDimensions = New System.Drawing.SizeF(8.0!, 16.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.White
-        Me.BackgroundImage = Global.My.Resources.Resources.Splash
+        Me.BackgroundImage = Global.My.Resources.Splash
         Me.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Center
         Me.ClientSize = New System.Drawing.Size(576, 298)
         Me.ControlBox = False

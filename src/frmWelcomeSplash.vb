@@ -43,14 +43,14 @@ Public Class frmWelcomeSplash
                     daily_Counter_clsPtr.IsValid()
                 End If
 
-                myglobal.MyGlobalVariables.frm_Login = New frmLogin
-                myglobal.MyGlobalVariables.frm_Login.Show()
+                GlobalVariables.frmLogin = New frmLogin
+                GlobalVariables.frmLogin.Show()
 
             End If
 
 
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, gc_AppName)
+            MsgBox(ex.Message, MsgBoxStyle.Critical, ProgramTitle)
         End Try
 
     End Sub

@@ -108,7 +108,7 @@ Partial Class frmWizard
         'btnNext
         '
         Me.btnNext.BackColor = System.Drawing.Color.Transparent
-        Me.btnNext.BackgroundImage = Global.My.Resources.Resources.previous_gray
+        Me.btnNext.BackgroundImage = Global.My.Resources.previous_gray
         Me.btnNext.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Center
         Me.btnNext.FlatAppearance.BorderColor = System.Drawing.Color.White
         Me.btnNext.FlatAppearance.BorderSize = 0
@@ -172,7 +172,7 @@ Partial Class frmWizard
         'btnSkip3
         '
         Me.btnSkip3.BackColor = System.Drawing.Color.Transparent
-        Me.btnSkip3.BackgroundImage = Global.My.Resources.Resources.skip_gray
+        Me.btnSkip3.BackgroundImage = Global.My.Resources.skip_gray
         Me.btnSkip3.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Center
         Me.btnSkip3.FlatAppearance.BorderColor = System.Drawing.Color.White
         Me.btnSkip3.FlatAppearance.BorderSize = 0
@@ -192,7 +192,7 @@ Partial Class frmWizard
         'btnSkip
         '
         Me.btnSkip.BackColor = System.Drawing.Color.Transparent
-        Me.btnSkip.BackgroundImage = Global.My.Resources.Resources.finish_green_wizard
+        Me.btnSkip.BackgroundImage = Global.My.Resources.finish_green_wizard
         Me.btnSkip.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Center
         Me.btnSkip.FlatAppearance.BorderColor = System.Drawing.Color.White
         Me.btnSkip.FlatAppearance.BorderSize = 0
@@ -212,7 +212,7 @@ Partial Class frmWizard
         'btnSkip2
         '
         Me.btnSkip2.BackColor = System.Drawing.Color.Transparent
-        Me.btnSkip2.BackgroundImage = Global.My.Resources.Resources.skip_gray
+        Me.btnSkip2.BackgroundImage = Global.My.Resources.skip_gray
         Me.btnSkip2.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Center
         Me.btnSkip2.FlatAppearance.BorderColor = System.Drawing.Color.White
         Me.btnSkip2.FlatAppearance.BorderSize = 0
@@ -232,7 +232,7 @@ Partial Class frmWizard
         'btnNext3
         '
         Me.btnNext3.BackColor = System.Drawing.Color.Transparent
-        Me.btnNext3.BackgroundImage = Global.My.Resources.Resources.previous_gray
+        Me.btnNext3.BackgroundImage = Global.My.Resources.previous_gray
         Me.btnNext3.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Center
         Me.btnNext3.FlatAppearance.BorderColor = System.Drawing.Color.White
         Me.btnNext3.FlatAppearance.BorderSize = 0
@@ -252,7 +252,7 @@ Partial Class frmWizard
         'btnPrevious
         '
         Me.btnPrevious.BackColor = System.Drawing.Color.Transparent
-        Me.btnPrevious.BackgroundImage = Global.My.Resources.Resources.next_gray
+        Me.btnPrevious.BackgroundImage = Global.My.Resources.next_gray
         Me.btnPrevious.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Center
         Me.btnPrevious.FlatAppearance.BorderColor = System.Drawing.Color.White
         Me.btnPrevious.FlatAppearance.BorderSize = 0
@@ -272,7 +272,7 @@ Partial Class frmWizard
         'btnNext2
         '
         Me.btnNext2.BackColor = System.Drawing.Color.Transparent
-        Me.btnNext2.BackgroundImage = Global.My.Resources.Resources.skip_gray
+        Me.btnNext2.BackgroundImage = Global.My.Resources.skip_gray
         Me.btnNext2.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Center
         Me.btnNext2.FlatAppearance.BorderColor = System.Drawing.Color.White
         Me.btnNext2.FlatAppearance.BorderSize = 0
@@ -292,7 +292,7 @@ Partial Class frmWizard
         'btnPrevious2
         '
         Me.btnPrevious2.BackColor = System.Drawing.Color.Transparent
-        Me.btnPrevious2.BackgroundImage = Global.My.Resources.Resources.next_gray
+        Me.btnPrevious2.BackgroundImage = Global.My.Resources.next_gray
         Me.btnPrevious2.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Center
         Me.btnPrevious2.FlatAppearance.BorderColor = System.Drawing.Color.White
         Me.btnPrevious2.FlatAppearance.BorderSize = 0
@@ -312,7 +312,7 @@ Partial Class frmWizard
         'btnSkip9
         '
         Me.btnSkip9.BackColor = System.Drawing.Color.Transparent
-        Me.btnSkip9.BackgroundImage = Global.My.Resources.Resources.skip_gray
+        Me.btnSkip9.BackgroundImage = Global.My.Resources.skip_gray
         Me.btnSkip9.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Center
         Me.btnSkip9.FlatAppearance.BorderColor = System.Drawing.Color.White
         Me.btnSkip9.FlatAppearance.BorderSize = 0
@@ -332,7 +332,7 @@ Partial Class frmWizard
         'btnSkip5
         '
         Me.btnSkip5.BackColor = System.Drawing.Color.Transparent
-        Me.btnSkip5.BackgroundImage = Global.My.Resources.Resources.next_gray
+        Me.btnSkip5.BackgroundImage = Global.My.Resources.next_gray
         Me.btnSkip5.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Center
         Me.btnSkip5.FlatAppearance.BorderColor = System.Drawing.Color.White
         Me.btnSkip5.FlatAppearance.BorderSize = 0
@@ -352,7 +352,7 @@ Partial Class frmWizard
         'btnStart
         '
         Me.btnStart.BackColor = System.Drawing.Color.Transparent
-        Me.btnStart.BackgroundImage = Global.My.Resources.Resources.skip_gray
+        Me.btnStart.BackgroundImage = Global.My.Resources.skip_gray
         Me.btnStart.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Center
         Me.btnStart.FlatAppearance.BorderColor = System.Drawing.Color.White
         Me.btnStart.FlatAppearance.BorderSize = 0
@@ -372,7 +372,7 @@ Partial Class frmWizard
         'btnSkip10
         '
         Me.btnSkip10.BackColor = System.Drawing.Color.Transparent
-        Me.btnSkip10.BackgroundImage = Global.My.Resources.Resources.previous_gray
+        Me.btnSkip10.BackgroundImage = Global.My.Resources.previous_gray
         Me.btnSkip10.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Center
         Me.btnSkip10.FlatAppearance.BorderColor = System.Drawing.Color.White
         Me.btnSkip10.FlatAppearance.BorderSize = 0
@@ -406,7 +406,7 @@ Partial Class frmWizard
         '
         'tpStartWizard
         '
-        Me.tpStartWizard.BackgroundImage = Global.My.Resources.Resources.wizard_finish1
+        Me.tpStartWizard.BackgroundImage = Global.My.Resources.wizard_finish1
         Me.tpStartWizard.Controls.Add(Me.lbLines)
         Me.tpStartWizard.Controls.Add(Me.btnSkip)
         Me.tpStartWizard.Controls.Add(Me.btnSkip3)
@@ -469,7 +469,7 @@ Partial Class frmWizard
         '
         Me.pbClient.BackColor = System.Drawing.Color.Transparent
         Me.pbClient.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
-        Me.pbClient.Image = Global.My.Resources.Resources.Category
+        Me.pbClient.Image = Global.My.Resources.Category
         Me.pbClient.Location = New System.Drawing.Point(608, 5)
         Me.pbClient.Name = "pbClient"
         Me.pbClient.Size = New System.Drawing.Size(50, 50)
@@ -627,7 +627,7 @@ Partial Class frmWizard
         '
         Me.pbAccount.BackColor = System.Drawing.Color.Transparent
         Me.pbAccount.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
-        Me.pbAccount.Image = Global.My.Resources.Resources.Product
+        Me.pbAccount.Image = Global.My.Resources.Product
         Me.pbAccount.Location = New System.Drawing.Point(608, 3)
         Me.pbAccount.Name = "pbAccount"
         Me.pbAccount.Size = New System.Drawing.Size(50, 50)
@@ -795,7 +795,7 @@ Partial Class frmWizard
         '
         Me.pbBusiness.BackColor = System.Drawing.Color.Transparent
         Me.pbBusiness.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
-        Me.pbBusiness.Image = Global.My.Resources.Resources.business
+        Me.pbBusiness.Image = Global.My.Resources.business
         Me.pbBusiness.Location = New System.Drawing.Point(608, 2)
         Me.pbBusiness.Name = "pbBusiness"
         Me.pbBusiness.Size = New System.Drawing.Size(50, 50)
@@ -898,7 +898,7 @@ Partial Class frmWizard
         '
         'tpStart
         '
-        Me.tpStart.BackgroundImage = Global.My.Resources.Resources.wizard_main1
+        Me.tpStart.BackgroundImage = Global.My.Resources.wizard_main1
         Me.tpStart.Controls.Add(Me.lbWelcome)
         Me.tpStart.Controls.Add(Me.btnStart)
         Me.tpStart.Location = New System.Drawing.Point(4, 22)

@@ -92,10 +92,10 @@ Public Class frmWizard
             Dim productLines As String() = tbAddress_Product.Lines
             For i As Integer = 0 To productLines.Length - 1
                 Dim chemical As String = productLines(i).ToString()
-                ' When LimitUser.MaxRecords is 0, only line indexes 0 to 49 are read. Blank lines
+                ' When c_licenseStatus is 0, only line indexes 0 to 49 are read. Blank lines
                 ' count toward the cap, so 60 lines with 12 blanks among the first 50 store at
                 ' most 38 names.
-                If i >= 50 And LimitUser.MaxRecords = 0 Then
+                If i >= 50 And c_licenseStatus = 0 Then
                     Exit For
                 End If
 
@@ -116,7 +116,7 @@ Public Class frmWizard
                 Dim chemical As String = clientLines(i).ToString()
                 ' When MaxRecords is 0, only the first 5 client lines (indexes 0 to 4) are read,
                 ' and blank lines count toward them.
-                If i >= 5 And LimitUser.MaxRecords = 0 Then
+                If i >= 5 And c_licenseStatus = 0 Then
                     Exit For
                 End If
 
@@ -403,7 +403,7 @@ Public Class frmWizard
             ' An empty box skips its loop entirely.
             If tbAddress_Product.Text <> "" Then
                 For i As Integer = 0 To tbAddress_Product.Lines.Length - 1
-                    If i >= 50 And LimitUser.MaxRecords = 0 Then
+                    If i >= 50 And c_licenseStatus = 0 Then
                         Exit For
                     End If
                     Dim chemical As String = CType(tbAddress_Product.Lines(i).ToString(), String)
@@ -419,7 +419,7 @@ Public Class frmWizard
 
             If tbAddress_Clients.Text <> "" Then
                 For i As Integer = 0 To tbAddress_Clients.Lines.Length - 1
-                    If i >= 5 And LimitUser.MaxRecords = 0 Then
+                    If i >= 5 And c_licenseStatus = 0 Then
                         Exit For
                     End If
                     Dim chemical As String = CType(tbAddress_Clients.Lines(i).ToString(), String)

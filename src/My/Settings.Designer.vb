@@ -46,7 +46,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=127.0.0.1,14330;Initial Catalog=catalog;User ID=sa;Password=catalog;Pooling=False")>  _
         Public Property DBConnection() As String
             Get
                 Return CType(Me("DBConnection"),String)
@@ -54,6 +54,15 @@ Namespace My
             Set
                 Me("DBConnection") = value
             End Set
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("3")>  _
+        Public ReadOnly Property Conn_type() As Integer
+            Get
+                Return CType(Me("Conn_type"),Integer)
+            End Get
         End Property
     End Class
 End Namespace

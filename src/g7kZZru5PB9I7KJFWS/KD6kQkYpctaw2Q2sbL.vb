@@ -347,14 +347,14 @@ Module KD6kQkYpctaw2Q2sbL
     End Function
 
     ''' <summary>
-    ''' Reads the setting with id 3 and stores it through r9PSaCnFy. On failure a message is shown
+    ''' Reads the setting with id 3 and stores it through SetBackupPath. On failure a message is shown
     ''' and the stored value is not changed.
     ''' </summary>
     Public Sub q4xCErJVr()
         Dim prevValue As String
         Try
             prevValue = clsDataStore.Access.GetSingleValue(Ka5QpYjjdBcGoSO4lD.w0TVFWGyiC(778) & ClsFieldParser.FieldIsNull(Ka5QpYjjdBcGoSO4lD.w0TVFWGyiC(796), "") & Ka5QpYjjdBcGoSO4lD.w0TVFWGyiC(816) & 3)
-            r9PSaCnFy(IIf(IsDBNull(prevValue), "", prevValue))
+            SetBackupPath(IIf(IsDBNull(prevValue), "", prevValue))
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, Ka5QpYjjdBcGoSO4lD.w0TVFWGyiC(48))
         End Try
@@ -382,10 +382,10 @@ Module KD6kQkYpctaw2Q2sbL
         slDAZjAgm = value
     End Sub
 
-    Public Function LStj5RleH() As String
+    Public Function GetBackupPath() As String
         Return eMKI9gbcZ
     End Function
-    Public Sub r9PSaCnFy(ByVal value As String)
+    Public Sub SetBackupPath(ByVal value As String)
         eMKI9gbcZ = value
     End Sub
 
