@@ -33,7 +33,7 @@ Public Class frmLogin
             End If
 
             Dim strTable As String = If(m_LoginMode = 1, "CredentialsUsers", "CredentialsSuperVisors")
-            Dim dt As DataTable = clsDataStore.Access.FillStatementWithParameters("SELECT [Password] FROM [" & strTable & "] WHERE UserName = @p0", Trim(txtUserName.Text))
+            Dim dt As DataTable = clsDataStore.Access.FillStatementWithParameters("SELECT ID, [Password] FROM [" & strTable & "] WHERE UserName = @p0", Trim(txtUserName.Text))
 
             If dt.Rows.Count = 0 OrElse ("" & dt.Rows(0)("Password")) <> txtPassword.Text Then
                 MsgBox("Invalid user name or password.", vbCritical, ProgramTitle)
@@ -42,6 +42,8 @@ Public Class frmLogin
                 Exit Sub
             End If
 
+            giUserProfileId = dt.Rows(0)("ID")
+            gGroupID = If(m_LoginMode = 1, 2, 1)
             ' The next window is shown before this one closes, so a form stays open throughout.
             If m_LoginMode = 1 Then
                 frmUserSplash.LoginStatus = True

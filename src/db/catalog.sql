@@ -104,7 +104,11 @@ INSERT INTO tblSettings (SettingID, SettingValue, IsEnabled) VALUES (2, '$', 0)
 GO
 INSERT INTO tblSettings (SettingID, SettingValue, IsEnabled) VALUES (3, '', 0)
 GO
+INSERT INTO tblSettings (SettingID, SettingValue, IsEnabled) VALUES (4, '1', 0)
+GO
 INSERT INTO tblSettings (SettingID, SettingValue, IsEnabled) VALUES (5, '0', 0)
+GO
+INSERT INTO tblSettings (SettingID, SettingValue, IsEnabled) VALUES (6, '0', 0)
 GO
 INSERT INTO CredentialsSuperVisors (UserName, Password) VALUES ('admin', 'admin')
 GO
