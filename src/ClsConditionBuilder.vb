@@ -215,7 +215,7 @@ Public Class ClsConditionBuilder
                 Case ComparisionOperator.Equals
                     Select Case dtype
                         Case DataType.StringType
-                            ConditionString = "='" & QuoteText(condition1) & " '"
+                            ConditionString = "='" & QuoteText(condition1) & "'"
                         Case DataType.NumericType
                             ConditionString = "=" & NumericText(condition1)
                         Case DataType.DateType
@@ -230,7 +230,7 @@ Public Class ClsConditionBuilder
                 Case ComparisionOperator.NotEquals
                     Select Case dtype
                         Case DataType.StringType
-                            ConditionString = "<>'" & QuoteText(condition1) & " '"
+                            ConditionString = "<>'" & QuoteText(condition1) & "'"
                         Case DataType.NumericType
                             ConditionString = "<>" & NumericText(condition1)
                         Case DataType.DateType
@@ -259,7 +259,7 @@ Public Class ClsConditionBuilder
                     End If
                 Case ComparisionOperator.EndsWith
                     If dtype = DataType.StringType Then
-                        ConditionString = "Like '%" & QuoteText(condition1) & " '"
+                        ConditionString = "Like '%" & QuoteText(condition1) & "'"
                     End If
                 Case ComparisionOperator.GreaterThan
                     Select Case dtype
@@ -286,7 +286,7 @@ Public Class ClsConditionBuilder
                         Case DataType.DateType
                             ConditionString = ">=" & lblstrWhere & Format(CDate(condition1), "MM/dd/yyyy") & lblstrWhere & ""
                         Case DataType.TimeType
-                            ConditionString = ">=" & lblstrWhere & Format(condition1, "HH:mm:ss") & lblstrWhere & ""
+                            ConditionString = ">=" & lblstrWhere & Format(CDate(condition1), "HH:mm:ss") & lblstrWhere & ""
                     End Select
                 Case ComparisionOperator.LesserThanEquals
                     Select Case dtype
@@ -307,7 +307,7 @@ Public Class ClsConditionBuilder
                     End If
                 Case ComparisionOperator.DoesNotEndWith
                     If dtype = DataType.StringType Then
-                        ConditionString = "Not Like '%" & QuoteText(condition1) & " '"
+                        ConditionString = "Not Like '%" & QuoteText(condition1) & "'"
                     End If
                 Case ComparisionOperator.NotBetween
                     Select Case dtype

@@ -27,7 +27,7 @@ Public Class ClsFieldParser
             If modUtils.g_DatabaseServer = 3 Or modUtils.g_DatabaseServer = 4 Then
                 Return "ISNULL(" & Fieldname & "," & TrueCond & ")"
             Else
-                Return "IFNULL(" & Fieldname & "," & TrueCond & "," & Fieldname & ")"
+                Return "IFNULL(" & Fieldname & "," & TrueCond & ")"
             End If
         Catch
             ' A bare Throw rethrows the same exception with its original stack trace. Nothing is
@@ -49,7 +49,7 @@ Public Class ClsFieldParser
                 ' with a leading minus sign.
                 Return "ISNULL(" & Fieldname & "," & TrueCond & ")"
             Else
-                Return "IFNULL(" & Fieldname & "," & TrueCond & "," & Fieldname & ")"
+                Return "IFNULL(" & Fieldname & "," & TrueCond & ")"
             End If
         Catch
             Throw
@@ -72,7 +72,7 @@ Public Class ClsFieldParser
                 Return "ISNULL(" & Fieldname & "," & TrueCond & ")"
             Else
                 TrueCond = TrueCond
-                Return "IFNULL(" & Fieldname & "," & TrueCond & "," & Fieldname & ")"
+                Return "IFNULL(" & Fieldname & "," & TrueCond & ")"
             End If
         Catch
             Throw
@@ -219,7 +219,7 @@ Public Class ClsFieldParser
             If modUtils.g_DatabaseServer = 3 Or modUtils.g_DatabaseServer = 4 Then
                 Return "DATEADD" & "(" & ParseDateInterval(dateinterval) & "," & number & "," & value & ")"
             Else
-                Return "DATE_ADD(" & ParseDateInterval(dateinterval) & " FROM " & number & "," & value & ")"
+                Return "DATE_ADD(" & value & ", INTERVAL " & number & " " & ParseDateInterval(dateinterval) & ")"
             End If
         Catch
             Throw
@@ -294,7 +294,7 @@ Public Class ClsFieldParser
                 ' is not used in this branch.
                 Return "DATENAME(M," & Fieldname & ")"
             Else
-                Return "DATE_FORMAT(" & Fieldname & "," & Chr(39) & "%M" & Chr(39) & Shortname & ")"
+                Return "DATE_FORMAT(" & Fieldname & "," & Chr(39) & If(Shortname, "%b", "%M") & Chr(39) & ")"
             End If
         Catch
             Throw

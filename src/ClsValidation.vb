@@ -34,6 +34,9 @@ Public Class ClsValidation
                             Dim domAry() As String = domainNameEmail.Split(New Char() {"."c})
                             If domAry.Length = 2 Then
                                 status = True
+                            Else
+                                status = False
+                                Exit For
                             End If
 
                         Else

@@ -3,6 +3,7 @@
 # database, runs the tests under Mono and Xvfb, and stops the stand-in.
 set -uo pipefail
 cd "$(dirname "$0")/.."
+exec 9>/tmp/catalog-tests.lock && flock 9
 dotnet build stubs/SqlServer/SqlServer.vbproj -nologo -v q || exit 1
 dotnet build tests/Tests.vbproj -nologo -v q || exit 1
 out=tests/bin/Debug/net48
@@ -12,7 +13,7 @@ mono stubs/SqlServer/bin/Debug/net48/SqlServer.exe 14330 "$out/db" > /tmp/sqlser
 server=$!
 trap 'kill $server 2>/dev/null' EXIT
 sleep 2
-MONO_IOMAP=all xvfb-run -a mono ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe "$out/Tests.dll" -noshadow | tee /tmp/xunit.log
+MONO_IOMAP=all xvfb-run -a mono ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe "$out/Tests.dll" -noshadow "$@" | tee /tmp/xunit.log
 status=${PIPESTATUS[0]}
 line=$(grep -o 'Total: [0-9]*, Errors: [0-9]*, Failed: [0-9]*, Skipped: [0-9]*' /tmp/xunit.log | tail -1)
 total=$(echo "$line" | sed 's/Total: \([0-9]*\).*/\1/'); failed=$(echo "$line" | sed 's/.*Failed: \([0-9]*\).*/\1/'); errors=$(echo "$line" | sed 's/.*Errors: \([0-9]*\).*/\1/')
