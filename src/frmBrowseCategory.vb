@@ -36,14 +36,14 @@ Public Class frmBrowseCategory
     End Sub
 
     ''' <summary>
-    ''' The picture is found where frmCategory stores it (ClsDMSFile, module "Category", the
+    ''' The picture is found where frmCategory stores it (ClsDMSFile, module "Categories", the
     ''' category's ID) and copied at most 180 x 160, so the file is not kept open. A missing or
     ''' unreadable file gives the No_Image placeholder.
     ''' </summary>
     Private Function CategoryPicture(ByVal lngCategoryId As Long, ByVal strFile As String) As Image
         Try
             Dim strPath As String = ""
-            If strFile <> "" Then strPath = New ClsDMSFile().RetrieveFile(strFile, "Category", lngCategoryId)
+            If strFile <> "" Then strPath = New ClsDMSFile().RetrieveFile(strFile, "Categories", lngCategoryId)
             If strPath <> "" AndAlso IO.File.Exists(strPath) Then
                 Using img As Image = Image.FromFile(strPath)
                     Dim dblScale As Double = Math.Min(180 / img.Width, 160 / img.Height)

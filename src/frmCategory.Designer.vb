@@ -184,7 +184,7 @@ Partial Class frmCategory
         Me.DataView.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
         Me.DataView.BackgroundColor = System.Drawing.Color.White
         Me.DataView.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.DataView.CellBorderStyle = System.Windows.Forms.DataGridViewCellBorderStyle.Raised
+        Me.DataView.CellBorderStyle = System.Windows.Forms.DataGridViewCellBorderStyle.[Single]
         Me.DataView.ColumnHeadersBorderStyle = System.Windows.Forms.DataGridViewHeaderBorderStyle.[Single]
         DataGridViewCellStyle2.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle2.BackColor = System.Drawing.Color.FromArgb(CType(CType(89, Byte), Integer), CType(CType(89, Byte), Integer), CType(CType(89, Byte), Integer))

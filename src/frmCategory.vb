@@ -577,9 +577,10 @@ Public Class frmCategory
         Return valid
     End Function
 
-    Private Sub ToolStripTextBox1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripTextBox1.Click
+    Private Sub ToolStripTextBox1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripTextBox1.Click, ToolStripTextBox1.Enter
         Try
-            ' The placeholder is cleared only on the first click, while Tag is still 0.
+            ' The placeholder is cleared only on the first click or entry into the box (Mono raises no
+            ' Click for a tool strip text box), while Tag is still 0.
             If ToolStripTextBox1.Tag = 0 Then
                 ToolStripTextBox1.Text = ""
                 ToolStripTextBox1.Tag = 1

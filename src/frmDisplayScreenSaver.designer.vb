@@ -42,6 +42,7 @@ Partial Class frmDisplayScreenSaver
         Me.PictureBox1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.PictureBox1.TabIndex = 0
         Me.PictureBox1.TabStop = False
+        AddHandler Me.PictureBox1.Click, AddressOf Me.frmDisplayScreenSaver_Click
         '
         'frmDisplayScreenSaver
         '

@@ -28,8 +28,8 @@ Public Class frmDisplayScreenSaver
         If e.KeyCode = Keys.Escape Or e.KeyCode = Keys.Enter Then
             Try
                 tmrChange.Enabled = False
-                frmUserSplash.Show()
                 frmUserSplash.LoginStatus = True
+                frmUserSplash.Show()
                 Me.Close()
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Critical, "DICS")
@@ -59,7 +59,7 @@ Public Class frmDisplayScreenSaver
                 ' Only the first settings row is read.
                 DMSRoomId = dtdtc.Rows(0)("DMSID")
                 DT.Columns.Add("Room1")
-                For indR As Integer = 1 To 5
+                For indR As Integer = 0 To 4
                     ' Null and empty cells are skipped, so DT holds only non-empty file names, in
                     ' column order.
                     Dim RoomName As String = IIf(IsDBNull(dtdtc.Rows(0)(indR)) = True, "", dtdtc.Rows(0)(indR))

@@ -97,9 +97,9 @@ Partial Public Class frmMain
     ''' <remarks></remarks>
     Private Sub mnuMaximizeForm_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
-            ' Application.Exit raises FormClosed on this form, which runs the backup prompt and
-            ' the other close steps.
-            Application.Exit()
+            ' Closing this form raises FormClosed, which runs the backup prompt and the other close
+            ' steps and then exits. Under Mono, Application.Exit closes forms without FormClosed.
+            Me.Close()
         Catch ex As Exception
             MsgBox(ex.Message, vbCritical, ProgramTitle)
         End Try
@@ -115,13 +115,13 @@ Partial Public Class frmMain
 
     Private Sub mnuSupportPage_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         Me.Cursor = Cursors.WaitCursor
-        LaunchApp("http://www.vendor-site.example/support.php?id=" & RegistrationID)
+        cYdtTfroL("http://www.vendor-site.example/support.php?id=" & RegistrationID)
         Me.Cursor = Cursors.Arrow
     End Sub
 
     Private Sub mnuWebsite_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         Me.Cursor = Cursors.WaitCursor
-        LaunchApp("http://www.vendor-site.example/wp-content/uploads/2013/08/Online-User-Manual.pdf")
+        cYdtTfroL("http://www.vendor-site.example/wp-content/uploads/2013/08/Online-User-Manual.pdf")
         Me.Cursor = Cursors.Arrow
     End Sub
 
@@ -149,7 +149,7 @@ Partial Public Class frmMain
 
         Try
             Me.Cursor = Cursors.WaitCursor
-            LaunchApp("http://www.vendor-site.example/wp-content/uploads/2013/08/Online-User-Manual.pdf")
+            cYdtTfroL("http://www.vendor-site.example/wp-content/uploads/2013/08/Online-User-Manual.pdf")
             Me.Cursor = Cursors.Arrow
         Catch ex As Exception
             MsgBox(ex.Message, vbCritical, ProgramTitle)
@@ -175,6 +175,9 @@ Partial Public Class frmMain
             If FolderExists(strBackupPath) = False Then
                 CreateFolder(strBackupPath)
             End If
+            ' The catalogue folder is made when the first picture is stored; it is created here so
+            ' that a catalogue without pictures can be backed up too.
+            CreateFolder(strImageFolder)
 
             ' Short dates and long times contain "/" and ":", which are not allowed in file names.
             ' Other separators from other cultures pass through unchanged.
@@ -301,6 +304,8 @@ Partial Public Class frmMain
                 Dim strZipFile As String = dlgOpen.FileName
                 Dim strTemp As String = Path.Combine(Path.GetTempPath(), "CatalogRestoreTemp")
 
+                ' A restore that failed earlier leaves its files here; they must not be restored.
+                If Directory.Exists(strTemp) Then Directory.Delete(strTemp, True)
                 CreateFolder(strTemp)
                 zip.ExtractFilesFromZip(strZipFile, strTemp, "")
 
@@ -309,7 +314,7 @@ Partial Public Class frmMain
                 ' The image folder is emptied and recreated so that images missing from the backup
                 ' do not survive the restore. Only the Products, Categories, ScreenSaver and
                 ' Videos subfolders are copied back. Anything else under Catalog is lost.
-                Directory.Delete(AppPath & "\Resources\Catalog", True)
+                If Directory.Exists(AppPath & "\Resources\Catalog") Then Directory.Delete(AppPath & "\Resources\Catalog", True)
                 Directory.CreateDirectory(AppPath & "\Resources\Catalog")
 
                 If Directory.Exists(strTemp & "\Resources\Catalog\Products") Then
@@ -449,13 +454,13 @@ Partial Public Class frmMain
             If Util.EditionType = 0 Or Util.EditionType = 1 Then
                 Select Case rnd.Next(1, 4)
                     Case 1
-                        LaunchApp("http://www.vendor-site.example/wp-content/uploads/2013/08/Online-User-Manual.pdf")
+                        cYdtTfroL("http://www.vendor-site.example/wp-content/uploads/2013/08/Online-User-Manual.pdf")
                     Case 2
-                        LaunchApp("http://www.vendor-site.example/wp-content/uploads/2013/08/Online-User-Manual.pdf")
+                        cYdtTfroL("http://www.vendor-site.example/wp-content/uploads/2013/08/Online-User-Manual.pdf")
                     Case 3
-                        LaunchApp("http://www.vendor-site.example/wp-content/uploads/2013/08/Online-User-Manual.pdf")
+                        cYdtTfroL("http://www.vendor-site.example/wp-content/uploads/2013/08/Online-User-Manual.pdf")
                     Case 4
-                        LaunchApp("http://www.vendor-site.example/wp-content/uploads/2013/08/Online-User-Manual.pdf")
+                        cYdtTfroL("http://www.vendor-site.example/wp-content/uploads/2013/08/Online-User-Manual.pdf")
                 End Select
             End If
 
@@ -469,19 +474,19 @@ Partial Public Class frmMain
 
     Private Sub mnuWebsite_Click_1(ByVal sender As Object, ByVal e As System.EventArgs)
         Me.Cursor = Cursors.WaitCursor
-        LaunchApp("http://www.vendor-site.example/wp-content/uploads/2013/08/Online-User-Manual.pdf")
+        cYdtTfroL("http://www.vendor-site.example/wp-content/uploads/2013/08/Online-User-Manual.pdf")
         Me.Cursor = Cursors.Arrow
     End Sub
 
     Private Sub mnuSupportPage_Click_1(ByVal sender As Object, ByVal e As System.EventArgs)
         Me.Cursor = Cursors.WaitCursor
-        LaunchApp("http://www.vendor-site.example/support.php?id=" & RegistrationID)
+        cYdtTfroL("http://www.vendor-site.example/support.php?id=" & RegistrationID)
         Me.Cursor = Cursors.Arrow
     End Sub
 
     Private Sub mnuWebsite_Click_2(ByVal sender As Object, ByVal e As System.EventArgs)
         Me.Cursor = Cursors.WaitCursor
-        LaunchApp("http://www.vendor-site.example/wp-content/uploads/2013/08/Online-User-Manual.pdf")
+        cYdtTfroL("http://www.vendor-site.example/wp-content/uploads/2013/08/Online-User-Manual.pdf")
         Me.Cursor = Cursors.Arrow
     End Sub
 
@@ -619,8 +624,10 @@ Partial Public Class frmMain
     Private Sub mnuRegister_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
             ' This uses the My.Forms default instance, parented to MainFormInstance and not to Me.
+            ' Show does not bring an open one forward, so it is activated too.
             My.Forms.frmRegister.MdiParent = MainFormInstance
             My.Forms.frmRegister.Show()
+            My.Forms.frmRegister.Activate()
         Catch ex As Exception
             MsgBox(ex.Message, vbCritical, ProgramTitle)
         End Try
@@ -740,7 +747,7 @@ Partial Public Class frmMain
 
     Private Sub mnuHelpHotline_Click(ByVal sender As Object, ByVal e As EventArgs)
         Me.Cursor = Cursors.WaitCursor
-        LaunchApp("http://www.vendor-site.example/wp-content/uploads/2013/08/Online-User-Manual.pdf")
+        cYdtTfroL("http://www.vendor-site.example/wp-content/uploads/2013/08/Online-User-Manual.pdf")
         Me.Cursor = Cursors.Arrow
     End Sub
 

@@ -99,7 +99,7 @@ Partial Public Class frmReports
 
             ultraGridExcelExporter1.Export(Me.ultraGrid1, fileName)
             MsgBox("PDF súbor sa vytvoril: " & fileName, MsgBoxStyle.Information, "asistent")
-            otvorSubor(fileName)
+            cYdtTfroL(fileName)
 
             datum = Nothing
             cas = Nothing
@@ -141,20 +141,20 @@ Partial Public Class frmReports
             Dim cas As String = Date.Now.ToLongTimeString
             Dim text As String = Me.treeView1.SelectedNode.Text
 
-            datum = datum.Replace(".", "_")
+            datum = datum.Replace(".", "_").Replace("/", "_")
             cas = cas.Replace(":", "_")
 
             Dim destination As String = "Reports"
             If Not Directory.Exists(destination) Then
                 Directory.CreateDirectory(destination)
             End If
-            ' The same name scheme as the other export. Two exports within the same second get the
-            ' same name.
-            Dim fileName As String = destination & "\" & text & "_" & datum & "_" & cas & ".xls"
+            ' The same name scheme as the other export, with "/" of the short date replaced too and
+            ' the platform's separator. Two exports within the same second get the same name.
+            Dim fileName As String = Path.Combine(destination, text & "_" & datum & "_" & cas & ".xls")
 
             ultraGridExcelExporter1.Export(Me.ultraGrid1, fileName)
             MsgBox("PDF súbor sa vytvoril: " & fileName, MsgBoxStyle.Information, "asistent")
-            otvorSubor(fileName)
+            cYdtTfroL(fileName)
 
             datum = Nothing
             cas = Nothing

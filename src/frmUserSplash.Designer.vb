@@ -60,6 +60,7 @@ Partial Class frmUserSplash
         Me.WindowState = System.Windows.Forms.FormWindowState.Maximized
         AddHandler Me.AutoValidateChanged, AddressOf Me.frmUserSplash_AutoValidateChanged
         AddHandler Me.Activated, AddressOf Me.frmUserSplash_Activated
+        AddHandler Me.Shown, AddressOf Me.frmUserSplash_Activated
         AddHandler Me.Load, AddressOf Me.frmUserSplash_Load
         Me.ResumeLayout(False)
         Me.PerformLayout()

@@ -23,7 +23,8 @@ Public Class frmUserSplash
             End If
 
             lbl_msg.TextAlign = ContentAlignment.TopCenter
-            ' Each activation restarts the 2.5-second wait before the next form opens.
+            ' Each activation restarts the 2.5-second wait before the next form opens. Shown runs this
+            ' too: Mono without a window manager raises no Activated.
             Timer1.Enabled = True
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, ProgramTitle)

@@ -137,7 +137,7 @@ Partial Class frmWizard
         Me.btnOK.Name = "btnOK"
         Me.btnOK.Size = New System.Drawing.Size(106, 28)
         Me.btnOK.TabIndex = 700
-        Me.btnOK.Text = "Finish"
+        Me.btnOK.Text = "Next"
         Me.btnOK.UseVisualStyleBackColor = False
         '
         'btnCancel
@@ -166,7 +166,7 @@ Partial Class frmWizard
         Me.btnFinish.Name = "btnFinish"
         Me.btnFinish.Size = New System.Drawing.Size(106, 28)
         Me.btnFinish.TabIndex = 698
-        Me.btnFinish.Text = "Finish"
+        Me.btnFinish.Text = "Previous"
         Me.btnFinish.UseVisualStyleBackColor = False
         '
         'btnSkip3

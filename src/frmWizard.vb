@@ -220,7 +220,7 @@ Public Class frmWizard
 
     ''' <summary>
     ''' Steps one page back. Pages are matched by their Text, so tab titles must stay distinct, and
-    ''' an unlisted page leaves the selection unchanged. Despite its caption, btnFinish calls this.
+    ''' an unlisted page leaves the selection unchanged. btnFinish ("Previous") calls this.
     ''' </summary>
     Private Sub BackAndForth()
         Try
@@ -275,7 +275,7 @@ Public Class frmWizard
             ElseIf strCurrent = tpProduct.Text Then
                 btnFinish.Visible = True
                 btnCancel.Visible = True
-                ' On the last page btnOK is hidden, and btnSkip on that page does the save.
+                ' On the last page btnOK gives way to btnCancel ("Finish"), which saves (FinishStep).
                 btnOK.Visible = False
                 tcWizards.SelectedTab = tpStartWizard
             ElseIf strCurrent = tpStartWizard.Text Then
@@ -382,7 +382,7 @@ Public Class frmWizard
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error")
         End Try
     End Sub
-    Private Sub FinishStep(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FinishStep(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         Try
             FinishIM()
         Catch ex As Exception

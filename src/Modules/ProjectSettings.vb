@@ -42,8 +42,11 @@ Public Module modUtils
 End Module
 
 Public Module gobjUserSettings
+    ''' <summary>
+    ''' An empty folder setting means the default catalogue folder, as at the start.
+    ''' </summary>
     Public Sub SetCatalogLocation(ByVal folder As String)
-        clsProjectSettings.appDMSPath = folder
+        clsProjectSettings.appDMSPath = If(folder = "", IO.Path.Combine(AppPath, "Resources", "Catalog"), folder)
     End Sub
 End Module
 

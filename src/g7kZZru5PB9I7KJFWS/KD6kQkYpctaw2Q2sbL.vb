@@ -301,6 +301,12 @@ Module KD6kQkYpctaw2Q2sbL
             ' Shell execution is needed so documents and links open in their associated program
             ' instead of being run as executables.
             psi.UseShellExecute = True
+            ' Mono's shell execute (6.6 and later) opens no document or link, so on Linux they are
+            ' handed to xdg-open.
+            If Environment.OSVersion.Platform = PlatformID.Unix Then
+                psi.Arguments = """" & URL & """"
+                psi.FileName = "xdg-open"
+            End If
             ' A maximized window is only a request, and the launched program may ignore it.
             psi.WindowStyle = ProcessWindowStyle.Maximized 'Important to see process details
 
