@@ -200,6 +200,7 @@ Partial Class frmControlPanel
         Me.SrcImage.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.SrcImage.TabIndex = 700
         Me.SrcImage.TabStop = False
+        Me.SrcImage.WaitOnLoad = True
         '
         'UserDetails
         '

@@ -172,15 +172,10 @@ Public Class MainWindowTests
         Dim stored As String = Path.Combine(m_Dir, "ScreenSaver", "4", "logo.png")
         Dim panel As frmControlPanel = ControlPanel()
         Dim box As PictureBox = Member(panel, "SrcImage")
-        Choosing(source, Sub() Invoke(panel, "btnCupload_Click"))
+        Assert.Empty(Answering(DialogResult.OK, Sub() Choosing(source, Sub() Invoke(panel, "btnCupload_Click"))))
         Assert.True(File.Exists(stored))
         Assert.Equal("logo.png", Profile("VATREGNUM", "NO_ACTIVE_SCHEMA = 4"))
         Assert.Equal(stored, box.ImageLocation)
-        For i As Integer = 1 To 50
-            If box.Image IsNot Nothing AndAlso box.Image.Width = 4 Then Exit For
-            Application.DoEvents()
-            Threading.Thread.Sleep(50)
-        Next
         Assert.Equal(New Drawing.Size(4, 3), box.Image.Size)
 
         Answering(DialogResult.OK, Sub() Invoke(panel, "btnCdelete_Click"))

@@ -116,7 +116,10 @@ Public Class Util
         UsageTime = 6
     End Enum
 
-    Private Shared ReadOnly StartTime As Date = Now
+    ''' <summary>
+    ''' The program's start, not Util's first use, which may come only when the main window closes.
+    ''' </summary>
+    Private Shared ReadOnly StartTime As Date = Process.GetCurrentProcess().StartTime
 
     ''' <summary>
     ''' 1 and 2 ask for a backup when the main window closes.
