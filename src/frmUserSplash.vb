@@ -132,7 +132,7 @@ Public Class frmUserSplash
                 Dim strFileName As String
                 Dim strFullPath As String
 
-                strFileName = clsDataStore.Access.GetSingleValue(wp_005_g_Splash + FieldIsNull(wp_005_g_f_FileName, "") + wp_005_r_c + "1" + wp_005_r_c + wp_005_k_IDByCode & 4)
+                strFileName = clsDataStore.Access.GetSingleValue(wp_005_g_Splash + ClsFieldParser.FieldIsNull(wp_005_g_f_FileName, "") + wp_005_r_c + "1" + wp_005_r_c + wp_005_k_IDByCode & 4)
 
                 'RETRIEVE THE FILE FROM THE DB
                 strFullPath = objDMSFile.RetrieveFile(strFileName, cf_SplashPicture, 4)

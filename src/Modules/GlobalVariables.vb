@@ -65,10 +65,6 @@ Module GlobalVariables
         idCostaRica = 2
     End Enum
 
-    Public Function FieldIsNull(ByVal FieldName As String, ByVal TrueCond As String) As String
-        Return ClsFieldParser.FieldIsNull(FieldName, TrueCond)
-    End Function
-
     ''' <summary>
     ''' True when the text holds a character that may not go into a name or a search.
     ''' </summary>
@@ -82,8 +78,7 @@ Module GlobalVariables
     Public Sub SysVarFill()
         Currency = clsDataStore.Access.GetSingleValue("SELECT VATREGNUM FROM SM_USER_PROFILE WHERE NO_ACTIVE_SCHEMA = 2") & ""
         SetBackupPath(clsDataStore.Access.GetSingleValue("SELECT SettingValue FROM tblSettings WHERE SettingID = 3") & "")
-        Dim folder As String = clsDataStore.Access.GetSingleValue("SELECT VATREGNUM FROM SM_USER_PROFILE WHERE NO_ACTIVE_SCHEMA = 3") & ""
-        If folder <> "" Then gobjUserSettings.SetCatalogLocation(folder)
+        gobjUserSettings.SetCatalogLocation(clsDataStore.Access.GetSingleValue("SELECT VATREGNUM FROM SM_USER_PROFILE WHERE NO_ACTIVE_SCHEMA = 3") & "")
     End Sub
 End Module
 End Namespace
