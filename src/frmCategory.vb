@@ -621,7 +621,7 @@ Public Class frmCategory
                         ErrorProvider1.SetError(ToolStrip1, "Category Name Contains Special Character")
                         Exit Try
                     End If
-                    cCriteria.Add("Category_Desc", ClsConditionBuilder.ComparisionOperator.Contains, ClsConditionBuilder.DataType.StringType, ToolStripTextBox1.Text.Replace("'", "''"), Nothing, True)
+                    cCriteria.Add("Category_Desc", ClsConditionBuilder.ComparisionOperator.Contains, ClsConditionBuilder.DataType.StringType, ToolStripTextBox1.Text, Nothing, True)
                 End If
 
                 sSQL = cCriteria.GetQuery

@@ -768,7 +768,7 @@ Public Class frmProduct
                     Exit Sub
                 Else
                     Me.errProvider.SetError(tsMain, "")
-                    conditionBuilder.Add(ClsMsg.GetMessage(7304), ClsConditionBuilder.ComparisionOperator.Contains, ClsConditionBuilder.DataType.StringType, tstSearch.Text.Replace("'", "''"), Nothing, True)
+                    conditionBuilder.Add(ClsMsg.GetMessage(7304), ClsConditionBuilder.ComparisionOperator.Contains, ClsConditionBuilder.DataType.StringType, tstSearch.Text, Nothing, True)
                 End If
 
                 Query = conditionBuilder.GetQuery

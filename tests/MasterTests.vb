@@ -150,7 +150,7 @@ Public Class CategoryTests
     <Fact>
     Public Sub SearchByNameListsMatchesOnly()
         Dim tag As String = Guid.NewGuid.ToString("N").Substring(0, 8)
-        AddCategory("Apple " & tag, 1)
+        AddCategory("Apple''s " & tag, 1)
         AddCategory("Pear " & tag, 1)
         Dim form As New frmCategory
         Try
@@ -159,9 +159,9 @@ Public Class CategoryTests
             Dim box As ToolStripTextBox = Member(form, "ToolStripTextBox1")
             box.Focus()
             Application.DoEvents()
-            box.Text = "pple " & tag
+            box.Text = "pple's " & tag
             Assert.Empty(Answering(DialogResult.OK, Sub() Dialogs.Invoke(form, "ToolStripButton1_Click")))
-            Assert.Equal({"Apple " & tag}, Names(Member(form, "DataView"), 1))
+            Assert.Equal({"Apple's " & tag}, Names(Member(form, "DataView"), 1))
         Finally
             form.Close()
             clsDataStore.Access.DeleteStatement("delete tbl_Category where Category_Desc LIKE '%" & tag & "'")
