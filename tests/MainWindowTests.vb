@@ -42,6 +42,7 @@ Public Class MainWindowTests
         clsDataStore.Access.UpdateStatement("UPDATE tblSettings SET SettingValue = '1' WHERE SettingID = 4")
         Currency = "$"
         gobjUserSettings.SetCatalogLocation("")
+        HAdNOVKRr7iJxLMTPX.PG2U6WtKmbsYbQEWAW.xywZXKtgfM = 0
         GroupName = GetGroupDescription()
         Environment.SetEnvironmentVariable("PATH", m_Path)
         Directory.Delete(m_Dir, True)
@@ -218,12 +219,15 @@ Public Class MainWindowTests
     End Sub
 
     ''' <summary>
-    ''' The check compares the licence read now with the one read at the start (GroupName).
+    ''' The check compares the licence read now with the one read at the start (GroupName); the
+    ''' licensing stand-in refuses every licence, so the test sets the level itself.
     ''' </summary>
     <Theory, InlineData(False), InlineData(True)>
     Public Sub LicenceCheckClosesTheProgramOnlyWhenTheLicenceChanged(ByVal changed As Boolean)
         Dim timer As Timer = Member(m_Main, "tmrHasBackUp")
-        If changed Then GroupName = "Licence level 1"
+        HAdNOVKRr7iJxLMTPX.PG2U6WtKmbsYbQEWAW.xywZXKtgfM = 1
+        CheckLicenseStatus()
+        If changed Then HAdNOVKRr7iJxLMTPX.PG2U6WtKmbsYbQEWAW.xywZXKtgfM = 2
         Dim texts = Answering(DialogResult.OK, Sub() Invoke(m_Main, "tmrHasBackUp_Tick"))
         Assert.Equal(changed, texts.Count = 1)
         Assert.Equal(changed, m_Main.IsDisposed)

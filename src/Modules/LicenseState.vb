@@ -13,7 +13,7 @@ Public Module modLicense
     ''' <summary>
     ''' The group of the licence read at start; the five-minute check compares it with a new read.
     ''' </summary>
-    Public GroupName As String = GetGroupDescription()
+    Public GroupName As String
 
     Public ReadOnly Property c_licenseStatus() As Integer
         Get
@@ -57,6 +57,7 @@ Public Module modLicense
 
     Public Sub CheckLicenseStatus()
         fWSK9brtm()
+        GroupName = GetGroupDescription()
     End Sub
 
     Public Class Encrypter
