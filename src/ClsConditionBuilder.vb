@@ -14,12 +14,12 @@ Public Class ClsConditionBuilder
     End Property
     Private Function GetDateDelimiter(Optional strWhere As Object = Nothing) As String
         ' Connection types 3 and 4 always get a plain quote. For other types the date-with-hash
-        ' flag picks between the two forms, and Nothing counts as False. The same string is
-        ' written on both sides of the value.
+        ' flag picks a hash instead, and Nothing counts as False. The same string is written on
+        ' both sides of the value.
         If My.Settings.Conn_type = 3 Or My.Settings.Conn_type = 4 Then
             Return " '"
         ElseIf strWhere Then
-            Return "'#"
+            Return "#"
         Else
             Return " '"
         End If

@@ -67,9 +67,8 @@ Public Class ClsFieldParser
         Try
             If modUtils.g_DatabaseServer = 3 Or modUtils.g_DatabaseServer = 4 Then
                 TrueCond = TrueCond
-                ' A Boolean concatenates as True or False. The ISNULL form therefore receives a
-                ' bare word rather than 1 or 0.
-                Return "ISNULL(" & Fieldname & "," & TrueCond & ")"
+                ' T-SQL has no True or False literal, so the Boolean is written as 1 or 0.
+                Return "ISNULL(" & Fieldname & "," & IIf(TrueCond, 1, 0) & ")"
             Else
                 TrueCond = TrueCond
                 Return "IFNULL(" & Fieldname & "," & TrueCond & ")"
@@ -137,12 +136,12 @@ Public Class ClsFieldParser
                         sqlstr = "REPLACE(CONVERT(varchar, " & Fieldname & ", 111), '/', '" & seperator & "')"
                     Case 4
                         sqlstr = "REPLACE(CONVERT(varchar, " & Fieldname & ", 11), '/', '" & seperator & "')"
-                    ' Styles 6 and 13 put spaces, not slashes, between the parts, so spaces are
+                    ' Styles 6 and 106 put spaces, not slashes, between the parts, so spaces are
                     ' what get replaced here.
                     Case 5
                         sqlstr = "REPLACE(CONVERT(varchar, " & Fieldname & ", 6), ' ', '" & seperator & "')"
                     Case 6
-                        sqlstr = "REPLACE(CONVERT(varchar, " & Fieldname & ", 13), ' ', '" & seperator & "')"
+                        sqlstr = "REPLACE(CONVERT(varchar, " & Fieldname & ", 106), ' ', '" & seperator & "')"
                 End Select
             End If
             Return sqlstr
@@ -246,8 +245,6 @@ Public Class ClsFieldParser
     Public Shared Function DbDatePart(dateinterval As DateInterval, value As String) As String
         Try
             If modUtils.g_DatabaseServer = 3 Or modUtils.g_DatabaseServer = 4 Then
-                ' The interval keyword comes from ParseDateInterval, so only day, month and year
-                ' give a usable part name.
                 Return "DATEPART" & "(" & ParseDateInterval(dateinterval) & "," & value & ")"
             Else
                 Return "EXTRACT(" & ParseDateInterval(dateinterval) & " FROM " & value & ")"
@@ -262,8 +259,8 @@ Public Class ClsFieldParser
         Dim interval As String = ""
         Try
 
-            ' Only day, month and year map to a keyword. Every other interval returns an empty
-            ' string.
+            ' Each interval maps to the keyword that both DATEADD/DATEPART and
+            ' DATE_ADD/EXTRACT accept.
             Select Case dateinterval
 
                 Case DateInterval.day
@@ -272,6 +269,14 @@ Public Class ClsFieldParser
                     interval = "month"
                 Case DateInterval.year
                     interval = "year"
+                Case DateInterval.week
+                    interval = "week"
+                Case DateInterval.hour
+                    interval = "hour"
+                Case DateInterval.minute
+                    interval = "minute"
+                Case DateInterval.seconds
+                    interval = "second"
             End Select
             Return interval
 

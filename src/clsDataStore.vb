@@ -303,9 +303,11 @@ Public Class clsDataStore
                     ' and this throws NullReferenceException.
                     objtransaction.Commit()
                     objtransaction.Dispose()
-                    ' The connection is disposed but objConnection keeps its reference, so
-                    ' IsNothing(objConnection) stays False on this instance afterwards.
                     objConnection.Dispose()
+                    ' As after a rollback, clearing both fields returns the instance to per-call
+                    ' connections.
+                    objConnection = Nothing
+                    objtransaction = Nothing
                 Catch ex As Exception
                     Throw ex
                 End Try
@@ -596,20 +598,23 @@ Public Class clsDataStore
                     objCommand.Connection = objConnection
                     If tblSpParameters IsNot Nothing Then
                         For Each drow As DataRow In tblSpParameters.Rows
-                            objCommand.Parameters.Item(drow("Name")) = drow("Value")
+                            Dim objParameter As DbParameter = objCommand.CreateParameter
+                            objParameter.ParameterName = drow("Name")
+                            objParameter.Value = drow("Value")
+                            objCommand.Parameters.Add(objParameter)
                         Next
                     End If
                     objDataAdapter.SelectCommand = objCommand
                     objDataAdapter.Fill(objTable)
+                    Return objTable
+                Catch ex As Exception
+                    Throw ex
+                Finally
                     If bAutoComplete Then
                         objConnection.Close()
                         objConnection.Dispose()
                         objConnection = Nothing
                     End If
-                    Return objTable
-                Catch ex As Exception
-                    Throw ex
-                Finally
                     objDataAdapter.Dispose()
                     objCommand.Dispose()
                     ' Finally always drops the collected parameters, even on failure, so each

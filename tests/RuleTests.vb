@@ -36,6 +36,22 @@ Public Class ConditionBuilderTests
         Assert.Equal(" F " & expected, builder.GetQuery)
     End Sub
 
+    ' Other connection types write a date between hashes when the flag asks for it, else between quotes.
+    <Theory>
+    <InlineData(True, " F =#01/31/2020#")>
+    <InlineData(False, " F = '01/31/2020 '")>
+    Public Sub DateOnOtherConnectionTypesFollowsTheHashFlag(ByVal withHash As Boolean, ByVal expected As String)
+        Dim settings As Object = GetType(ClsConditionBuilder).Assembly.GetType("My.MySettings").GetProperty("Default").GetValue(Nothing)
+        settings.Item("Conn_type") = 2
+        Try
+            Dim builder As New ClsConditionBuilder
+            builder.Add("F", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.DateType, "2020-01-31", Nothing, withHash)
+            Assert.Equal(expected, builder.GetQuery)
+        Finally
+            settings.Item("Conn_type") = 3
+        End Try
+    End Sub
+
     <Theory>
     <InlineData(ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.StringType, "a", "b", "Not Required")>
     <InlineData(ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.NumericType, 1, Nothing, "Are Required")>
@@ -56,6 +72,7 @@ Public Class FieldParserTests
     Private Shared Function Fragment(ByVal name As String) As String
         Select Case name
             Case "IsNull" : Return ClsFieldParser.FieldIsNull("F", "")
+            Case "BoolNull" : Return ClsFieldParser.FieldIsNull("F", True)
             Case "Date" : Return ClsFieldParser.FormatDateField("F", ClsFieldParser.dateformat.ddMMyyyy, "-")
             Case "MonthDate" : Return ClsFieldParser.FormatDateField("F", ClsFieldParser.dateformat.ddMMMyyyy, "-")
             Case "Time" : Return ClsFieldParser.FormatTimeField("F", ClsFieldParser.TimeFormat.hhmm, ".")
@@ -74,7 +91,8 @@ Public Class FieldParserTests
     <Theory>
     <InlineData("IsNull", "ISNULL(F,null)", "IFNULL(F,null)")>
     <InlineData("Date", "REPLACE(CONVERT(varchar, F, 103), '/', '-')", "DATE_FORMAT(F, '%d-%m-%Y')")>
-    <InlineData("MonthDate", "REPLACE(CONVERT(varchar, F, 13), ' ', '-')", "DATE_FORMAT(F, '%d-%b-%Y')")>
+    <InlineData("BoolNull", "ISNULL(F,1)", "IFNULL(F,True)")>
+    <InlineData("MonthDate", "REPLACE(CONVERT(varchar, F, 106), ' ', '-')", "DATE_FORMAT(F, '%d-%b-%Y')")>
     <InlineData("Time", "REPLACE(CONVERT(varchar(5), F, 108), ':', '.')", "DATE_FORMAT(F, '%h.%i')")>
     <InlineData("Add", "DATEADD(day,2,F)", "DATE_ADD(F, INTERVAL 2 day)")>
     <InlineData("Part", "DATEPART(month,F)", "EXTRACT(month FROM F)")>
@@ -273,7 +291,8 @@ Public Class DataStoreTests
         Assert.Equal(1, txn.UpdateStatement("UPDATE tbl_POS_Sales SET CatID = 2 WHERE Id = " & id))
         Assert.Equal(2, txn.GetSingleValue("SELECT CatID FROM tbl_POS_Sales WHERE Id = " & id))
         If commit Then txn.CommitTransaction() Else txn.RollbackTransaction()
-        Dim kept As Object = clsDataStore.Access.GetSingleValue("SELECT CatID FROM tbl_POS_Sales WHERE Id = " & id)
+        ' Afterwards the same instance runs each call on a connection of its own.
+        Dim kept As Object = txn.GetSingleValue("SELECT CatID FROM tbl_POS_Sales WHERE Id = " & id)
         clsDataStore.Access.DeleteStatement("delete tbl_POS_Sales where InvoiceNumber = '" & tag & "'")
         Assert.Equal(If(commit, CObj(2), Nothing), kept)
     End Sub
