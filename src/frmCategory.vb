@@ -277,12 +277,15 @@ Public Class frmCategory
         Dim resultValue As Long = 0
         Try
 
-            resultValue = CLng(clsDataStore.Access.GetSingleValue("Select ISNULL(CatID, 0) AS SalesId FROM tbl_POS_Sales WHERE InvoiceNumber = '" & txt_desc.Text.Replace("'", "''") & "' AND Id = " & CatID))
+            ' Another category with the name that would be saved (trimmed) makes the result nonzero.
+            resultValue = CLng(clsDataStore.Access.GetSingleValue("Select ISNULL(Category_ID, 0) AS CategoryId FROM tbl_Category WHERE Category_Desc = '" & Trim(txt_desc.Text).Replace("'", "''") & "' AND Category_ID <> " & CatID))
 
             getID = resultValue
             Exit Function
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "CirSys")
+            ' A failed check must not let the save go ahead.
+            getID = -1
         Finally
 
         End Try
@@ -628,7 +631,7 @@ Public Class frmCategory
 
                 ' Appended after the condition builder output so that search results match the
                 ' list filter and are sorted by name.
-                sSQL = sSQL & " and Category_Desc <>'dataGroup' Order by Category_Desc"
+                sSQL = sSQL & " and Category_Active = 1 and Category_Desc <>'dataGroup' Order by Category_Desc"
                 wp_Search(sSQL)
             End If
 

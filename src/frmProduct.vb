@@ -98,17 +98,17 @@ Public Class frmProduct
             '.Kayit_Resim1
             Kayit_Resim1 = picImage1.ImageLocation
             If Kayit_Resim1 <> "" Then
-                fileName1 = Path.GetFileName(Kayit_Resim1)
+                fileName1 = Path.GetFileName(Kayit_Resim1).Replace("'", "''")
             End If
             '.Kayit_Resim2
             Kayit_Resim2 = picImage2.ImageLocation
             If Kayit_Resim2 <> "" Then
-                fileName2 = Path.GetFileName(Kayit_Resim2)
+                fileName2 = Path.GetFileName(Kayit_Resim2).Replace("'", "''")
             End If
             '.Resim3
             Resim3 = picImage3.ImageLocation
             If Resim3 <> "" Then
-                fileName3 = Path.GetFileName(Resim3)
+                fileName3 = Path.GetFileName(Resim3).Replace("'", "''")
             End If
 
             mProductId = clsDataStore.Access.InsertStatement("insert into Urun(" &
@@ -128,8 +128,8 @@ Public Class frmProduct
                                                "'" & Urun_Adi & "'" &
                                                ",'" & Urun_KodU & "'" &
                                                ",'" & Aciklama & "'" &
-                                               "," & Fiyat &
-                                               "," & kampanya_fiyat &
+                                               "," & Fiyat.ToString(Globalization.CultureInfo.InvariantCulture) &
+                                               "," & kampanya_fiyat.ToString(Globalization.CultureInfo.InvariantCulture) &
                                                "," & Kategori_ID &
                                                "," & CInt(chkCampaign.CheckState) &
                                                ", '" & fileName1 & "'" &
@@ -264,25 +264,25 @@ Public Class frmProduct
             '.Kayit_Resim1
             Kayit_Resim1 = picImage1.ImageLocation
             If Kayit_Resim1 <> "" Then
-                fileName1 = Path.GetFileName(Kayit_Resim1)
+                fileName1 = Path.GetFileName(Kayit_Resim1).Replace("'", "''")
             End If
             '.Kayit_Resim2
             Kayit_Resim2 = picImage2.ImageLocation
             If Kayit_Resim2 <> "" Then
-                fileName2 = Path.GetFileName(Kayit_Resim2)
+                fileName2 = Path.GetFileName(Kayit_Resim2).Replace("'", "''")
             End If
             '.Resim3
             Resim3 = picImage3.ImageLocation
             If Resim3 <> "" Then
-                fileName3 = Path.GetFileName(Resim3)
+                fileName3 = Path.GetFileName(Resim3).Replace("'", "''")
             End If
 
             clsDataStore.Access.UpdateStatement("update Urun set" &
                                                " Urun_Adi='" & Urun_Adi & "'" &
                                                ", Urun_KodU='" & Urun_KodU & "'" &
                                                ", Aciklama='" & Aciklama & "'" &
-                                               ", Fiyat=" & Fiyat &
-                                               ", kampanya_fiyat=" & kampanya_fiyat &
+                                               ", Fiyat=" & Fiyat.ToString(Globalization.CultureInfo.InvariantCulture) &
+                                               ", kampanya_fiyat=" & kampanya_fiyat.ToString(Globalization.CultureInfo.InvariantCulture) &
                                                ", Kategori_ID=" & Kategori_ID &
                                                ", Kampanya=" & CInt(chkCampaign.CheckState) &
                                                ", Kayit_Resim1='" & fileName1 & "'" &
@@ -411,7 +411,7 @@ Public Class frmProduct
         Dim result As Long = 0
 
         Try
-            result = CLng(clsDataStore.Access.GetSingleValue("select count(Urun_ID) from Urun where Urun_Adi='" & txtProductName.Text.Replace("'", "''") & "' and Urun_ID<>" & mProductId))
+            result = CLng(clsDataStore.Access.GetSingleValue("select count(Urun_ID) from Urun where Urun_Adi='" & Trim(txtProductName.Text.Replace("'", "''")) & "' and Urun_ID<>" & mProductId))
             Return result
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, ClsMsg.GetMessage(9508))
@@ -648,8 +648,11 @@ Public Class frmProduct
 
 
             If dgvProducts.RowCount > 0 Then
+                ClearForm()
                 mProductId = CInt(dgvProducts.Item(0, dgvProducts.CurrentRow.Index).Value)
                 RetrieveRecord()
+                ' ClearForm moves the focus to the name box; the arrow keys go on in the grid.
+                dgvProducts.Focus()
             End If
 
 
@@ -698,6 +701,7 @@ Public Class frmProduct
                     MsgBox(ClsMsg.GetMessage(13920), MsgBoxStyle.Critical, ClsMsg.GetMessage(48))
                 End If
             End If
+            OpenFD.Dispose()
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, ClsMsg.GetMessage(48))
@@ -815,6 +819,7 @@ Public Class frmProduct
                     MsgBox(ClsMsg.GetMessage(13920), MsgBoxStyle.Critical, ClsMsg.GetMessage(48))
                 End If
             End If
+            OpenFD.Dispose()
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, ClsMsg.GetMessage(48))
@@ -841,6 +846,7 @@ Public Class frmProduct
                     MsgBox(ClsMsg.GetMessage(13920), MsgBoxStyle.Critical, ClsMsg.GetMessage(48))
                 End If
             End If
+            OpenFD.Dispose()
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, ClsMsg.GetMessage(48))

@@ -168,19 +168,23 @@ Public Class CategoryTests
         End Try
     End Sub
 
-    <Fact>
-    Public Sub EmptyNameIsRefused()
+    <Theory>
+    <InlineData(False, "Field is empty")>
+    <InlineData(True, "Given data is already Exists")>
+    Public Sub EmptyOrTakenNameIsRefused(ByVal taken As Boolean, ByVal message As String)
+        Dim name As String = Unique("Taken"), id As Long = AddCategory(name, 1)
         Dim before As Long = Count("1 = 1")
         Dim form As New frmCategory
         Try
             form.Show()
             Application.DoEvents()
-            Member(form, "txt_desc").Text = ""
+            Member(form, "txt_desc").Text = If(taken, name, "")
             Assert.Empty(Answering(DialogResult.OK, Sub() Dialogs.Invoke(form, "ToolStripButtonSave_Click")))
-            Assert.Equal("Field is empty", CType(Member(form, "ErrorProvider1"), ErrorProvider).GetError(Member(form, "txt_desc")))
+            Assert.Equal(message, CType(Member(form, "ErrorProvider1"), ErrorProvider).GetError(Member(form, "txt_desc")))
             Assert.Equal(before, Count("1 = 1"))
         Finally
             form.Close()
+            clsDataStore.Access.DeleteStatement("delete tbl_Category where Category_ID = " & id)
         End Try
     End Sub
 
@@ -239,6 +243,47 @@ Public Class ProductTests
         Finally
             form.Close()
             clsDataStore.Access.DeleteStatement("delete from Urun where Urun_ID = " & id)
+        End Try
+    End Sub
+
+    ' A decimal comma of the user's culture and an apostrophe in a picture's name are saved as
+    ' entered, for a new item and for an edited one.
+    <Theory, InlineData("AddRecord"), InlineData("EditRecord")>
+    Public Sub PriceAndPictureNameAreSavedUnderACommaCulture(ByVal save As String)
+        Dim name As String = Unique("Tea"), id As Long = If(save = "EditRecord", AddProduct(name), 0)
+        Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Dim form As frmProduct = Open()
+        Try
+            If id <> 0 Then Pick(form, Member(form, "dgvProducts"), name, "dgvProducts_CellClick")
+            Member(form, "txtProductName").Text = name
+            Member(form, "txtPrice").Text = "12,75"
+            Member(form, "picImage1").ImageLocation = Picture("it's.png")
+            Assert.Equal({""}, Answering(DialogResult.OK, Sub() GetType(frmProduct).GetMethod(save, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, Nothing)))
+            Assert.Equal(1L, CLng(clsDataStore.Access.GetSingleValue("SELECT COUNT(*) FROM Urun WHERE Urun_Adi = '" & name & "' AND Fiyat = 12.75 AND Kayit_Resim1 = 'it''s.png'")))
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+            form.Close()
+            clsDataStore.Access.DeleteStatement("delete from Urun where Urun_Adi = '" & name & "'")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ArrowKeyToAnotherRowClearsWhatWasChosenForThePreviousItem()
+        Dim first As String = Unique("Tea"), second As String = Unique("Tea")
+        Dim ids As Long() = {AddProduct(first), AddProduct(second)}
+        Dim form As frmProduct = Open()
+        Try
+            Dim grid As DataGridView = Member(form, "dgvProducts")
+            Pick(form, grid, first, "dgvProducts_CellClick")
+            Member(form, "picImage1").ImageLocation = Picture("tea.png")
+            grid.CurrentCell = grid.Rows(Names(grid, 1).IndexOf(second)).Cells(1)
+            Assert.Empty(Answering(DialogResult.OK, Sub() Dialogs.Invoke(form, "dgvProducts_KeyUp", New KeyEventArgs(Keys.Down))))
+            Assert.Equal(second, Member(form, "txtProductName").Text)
+            Assert.Equal("", Member(form, "picImage1").ImageLocation)
+        Finally
+            form.Close()
+            clsDataStore.Access.DeleteStatement("delete from Urun where Urun_ID IN (" & ids(0) & "," & ids(1) & ")")
         End Try
     End Sub
 
