@@ -117,7 +117,7 @@ Public Class frmBrowseProduct
             Dim strMySqlStatement As String
 
             ' p_CategoryId is a Long, so only digits are concatenated into the statement.
-            strMySqlStatement = "SELECT tblProduct.*,tblCategoryProduct.CategoryID FROM tblProduct INNER JOIN tblCategoryProduct ON tblProduct.ID = tblCategoryProduct.ProductID WHERE tblCategoryProduct.CategoryID = " & p_CategoryId & " AND tblProduct.IsHide = " & ClsValueParser.BooleanValue(True) & " AND tblProduct.IsDelete = 0"
+            strMySqlStatement = "SELECT tblProduct.*,tblCategoryProduct.CategoryID FROM tblProduct INNER JOIN tblCategoryProduct ON tblProduct.ID = tblCategoryProduct.ProductID WHERE tblCategoryProduct.CategoryID = " & p_CategoryId & " AND tblProduct.IsHide = " & ClsValueParser.BooleanValue(False) & " AND tblProduct.IsDelete = 0"
             dtProductList = clsDataStore.Access.FillStatement(strMySqlStatement)
 
             ' This is the last valid row index, not the row count: 3 rows give 2, and an empty
@@ -178,8 +178,8 @@ Public Class frmBrowseProduct
                 lblproductspecification.Text = IIf(IsDBNull(dtProductList.Rows(intItemIndex)("Specification")), "", dtProductList.Rows(intItemIndex)("Specification"))
 
 
-                Dim curPriceNew As Double = IIf(IsDBNull(dtProductList.Rows(intItemIndex)("PriceNew")), "", dtProductList.Rows(intItemIndex)("PriceNew"))
-                Dim curPriceOld As Double = IIf(IsDBNull(dtProductList.Rows(intItemIndex)("PriceOld")), "", dtProductList.Rows(intItemIndex)("PriceOld"))
+                Dim curPriceNew As Double = IIf(IsDBNull(dtProductList.Rows(intItemIndex)("PriceNew")), 0, dtProductList.Rows(intItemIndex)("PriceNew"))
+                Dim curPriceOld As Double = IIf(IsDBNull(dtProductList.Rows(intItemIndex)("PriceOld")), 0, dtProductList.Rows(intItemIndex)("PriceOld"))
 
                 lblproductcode.Text = ""
                 lblproductprice.Text = ""

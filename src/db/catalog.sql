@@ -69,7 +69,7 @@ CREATE TABLE Urun (
     Urun_Durumu BIT NOT NULL DEFAULT 0
 )
 GO
-CREATE VIEW tblProduct AS SELECT Urun_ID AS ID, Urun_Adi AS Name, Urun_KodU AS ModelName, Aciklama AS Specification, Fiyat AS PriceNew, CASE WHEN Kampanya = 1 THEN kampanya_fiyat ELSE 0 END AS PriceOld, Kampanya AS IsVisible, Kayit_Resim1 AS MainImage, Kayit_Resim2 AS FirstThumbImage, Resim3 AS SecondThumbImage, Urun_Durumu AS IsHide, 0 AS IsDelete FROM Urun
+CREATE VIEW tblProduct AS SELECT Urun_ID AS ID, Urun_Adi AS Name, Urun_KodU AS ModelName, Aciklama AS Specification, Fiyat AS PriceNew, CASE WHEN Kampanya = 1 THEN kampanya_fiyat ELSE 0 END AS PriceOld, Kampanya AS IsVisible, Kayit_Resim1 AS MainImage, Kayit_Resim2 AS FirstThumbImage, Resim3 AS SecondThumbImage, CASE WHEN Urun_Durumu = 1 THEN 0 ELSE 1 END AS IsHide, 0 AS IsDelete FROM Urun
 GO
 CREATE VIEW tblCategoryProduct AS SELECT Urun_ID AS ProductID, Kategori_ID AS CategoryID FROM Urun
 GO
