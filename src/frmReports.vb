@@ -10,10 +10,9 @@ Partial Public Class frmReports
             Me.Cursor = Cursors.WaitCursor
 
             vytvorStromTimov()
-            ' This needs the root node that vytvorStrom adds, and that node exists only when
-            ' nazovModulu is 1. With an empty tree Nodes(0) throws, and the remaining setup below
-            ' is skipped.
-            Me.treeView1.Nodes(0).Expand()
+            ' The root node that vytvorStrom adds exists only when nazovModulu is 1; with an empty
+            ' tree there is nothing to expand and the remaining setup below still runs.
+            If Me.treeView1.Nodes.Count > 0 Then Me.treeView1.Nodes(0).Expand()
 
             Select Case clsReadBasicDataFromFileToCatalos.nazovModulu
                 Case 4
@@ -81,10 +80,9 @@ Partial Public Class frmReports
             Dim cas As String = Date.Now.ToLongTimeString
             Dim text As String = Me.treeView1.SelectedNode.Text
 
-            ' Only "." in the short date and ":" in the time are replaced. For example, "14:05:09"
-            ' becomes "14_05_09". A short date with other separators would put those characters
-            ' into the file name.
-            datum = datum.Replace(".", "_")
+            ' "." and "/" in the short date and ":" in the time are replaced. For example,
+            ' "14:05:09" becomes "14_05_09".
+            datum = datum.Replace(".", "_").Replace("/", "_")
             cas = cas.Replace(":", "_")
 
             ' This is a relative path, so the folder is created under the process's current
@@ -95,7 +93,7 @@ Partial Public Class frmReports
             End If
             ' The name has the form "<node text>_<date>_<time>.xls". Because the node text is used
             ' unchanged, it may hold only characters that are valid in file names.
-            Dim fileName As String = destination & "\" & text & "_" & datum & "_" & cas & ".xls"
+            Dim fileName As String = Path.Combine(destination, text & "_" & datum & "_" & cas & ".xls")
 
             ultraGridExcelExporter1.Export(Me.ultraGrid1, fileName)
             MsgBox("PDF súbor sa vytvoril: " & fileName, MsgBoxStyle.Information, "asistent")

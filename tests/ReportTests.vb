@@ -49,6 +49,24 @@ Public Class ReportTests
         Assert.Equal(Today, CType(Member("dtpDateFrom"), DateTimePicker).Value.Date)
     End Sub
 
+    ' Another module builds no tree; the rest of the setup still runs, and module 4 offers the
+    ' column chooser.
+    <Fact>
+    Public Sub AnotherModuleOpensWithAnEmptyTreeAndModuleFourWithTheColumnChooser()
+        clsReadBasicDataFromFileToCatalos.nazovModulu = 4
+        Dim other As New frmReports
+        Try
+            Assert.Empty(Answering(DialogResult.OK, Sub()
+                                                        other.Show()
+                                                        Application.DoEvents()
+                                                    End Sub))
+            Assert.True(CType(GetType(frmReports).GetField("tsbShowColumnChooser", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(other), ToolStripItem).Visible)
+        Finally
+            clsReadBasicDataFromFileToCatalos.nazovModulu = 1
+            other.Close()
+        End Try
+    End Sub
+
     ' Counts are over the whole table: 2 men, 1 woman, 3 in all, on every row of the chosen group.
     <Theory>
     <InlineData("Domáce miláčiky", "Test Ann|Test Bob")>
