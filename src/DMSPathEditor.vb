@@ -18,16 +18,13 @@ Class DMSPathEditor
                                         ByVal value As Object) As Object
 
         ' Only ISIM and FOTI open a folder picker; other vendors keep the current value. The
-        ' picker opens only when value is not Nothing, and an empty selection keeps the old value.
+        ' picker opens for a path never set too, and an empty selection keeps the old value.
         Select Case VendorConvertor
             Case "ISIM"
 
                 Dim fd_dlg As FolderBrowserDialog = New FolderBrowserDialog()
 
-                If value IsNot Nothing Then
-
-                    fd_dlg.ShowDialog()
-                End If
+                fd_dlg.ShowDialog()
 
                 If fd_dlg.SelectedPath = "" Then Return MyBase.EditValue(context, provider, value)
 
@@ -38,10 +35,7 @@ Class DMSPathEditor
 
                 Dim fd_dlg As FolderBrowserDialog = New FolderBrowserDialog()
 
-                If value IsNot Nothing Then
-
-                    fd_dlg.ShowDialog()
-                End If
+                fd_dlg.ShowDialog()
 
                 If fd_dlg.SelectedPath <> "" Then Return fd_dlg.SelectedPath
         End Select

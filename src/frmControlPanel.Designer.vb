@@ -318,7 +318,7 @@ Partial Class frmControlPanel
         Me.txtObjectlocation.Size = New System.Drawing.Size(236, 23)
         Me.txtObjectlocation.TabIndex = 2
         Me.ToolTip1.SetToolTip(Me.txtObjectlocation, "")
-        Me.txtObjectlocation.UseSystemPasswordChar = True
+        Me.txtObjectlocation.UseSystemPasswordChar = False
         '
         'grpUserDetails
         '

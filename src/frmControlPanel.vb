@@ -186,7 +186,7 @@ Public Class frmControlPanel
             DefaultValue = clsDataStore.Access.GetSingleValue("Select " & clsFieldParser.FieldIsNull("VATREGNUM", "") & " from SM_USER_PROFILE where NO_ACTIVE_SCHEMA = " & 2)
             ' A stored value that is not in the list is appended, so the SelectedValue below can
             ' still match it.
-            If dtCurrencyDetails.Select("CURNAME = '" & DefaultValue & "'").Length = 0 Then
+            If dtCurrencyDetails.Select("CURNAME = '" & DefaultValue.Replace("'", "''") & "'").Length = 0 Then
                 row = dtCurrencyDetails.NewRow
                 row(0) = DefaultValue
                 dtCurrencyDetails.Rows.Add(row)
@@ -235,9 +235,8 @@ Public Class frmControlPanel
 
     Private Sub CreateProfileFolder(ByVal sDirectory As String)
         Try
-            ' The path is joined without a separator. With "C:\Data\" this gives "C:\Data\" &
-            ' gmsItem, but with "C:\Data" the name is glued onto the last folder.
-            sDirectory = sDirectory & gmsItem
+            ' The subfolder goes inside the chosen folder, with or without a trailing separator.
+            sDirectory = Path.Combine(sDirectory, gmsItem)
             If Not Directory.Exists(sDirectory) Then
                 Directory.CreateDirectory(sDirectory)
             End If
@@ -248,7 +247,7 @@ Public Class frmControlPanel
 
     Private Sub DeleteProfileFolder(ByVal sDirectory As String)
         Try
-            sDirectory = sDirectory & (gmsItem)
+            sDirectory = Path.Combine(sDirectory, gmsItem)
             If Directory.Exists(sDirectory) Then
                 ' Directory.Delete without the recursive flag throws if the folder is not empty.
                 ' The error is shown here.
@@ -261,13 +260,12 @@ Public Class frmControlPanel
 
     Private Sub wf_CreateProfileFile()
         Try
-            ' Same joining rule: "C:\Data\" gives "C:\Data\Test.doc", while "C:\Data" gives
-            ' "C:\DataTest.doc".
-            Dim fileName As String = (Me.txtFolder.Text + "Test.doc")
-            If fileName <> "" Then
+            ' Same joining rule: "C:\Data" and "C:\Data\" both give "C:\Data\Test.doc".
+            Dim fileName As String = Path.Combine(Me.txtFolder.Text, "Test.doc")
+            ' A Test.doc that is already there is the user's own file: it is neither tested nor
+            ' deleted.
+            If Not File.Exists(fileName) Then
                 Dim oFile As System.IO.StreamWriter
-                ' The file is opened in append mode. If a Test.doc already exists, its old first
-                ' line is what the read check sees, and the whole file is deleted afterwards.
                 oFile = New System.IO.StreamWriter(fileName, True)
                 oFile.WriteLine("This is a test File")
                 oFile.Close()
@@ -283,7 +281,7 @@ Public Class frmControlPanel
     Private Sub wf_ReadProfileFile()
         Try
             Dim oFile As System.IO.StreamReader
-            oFile = System.IO.File.OpenText(Me.txtFolder.Text + "Test.doc")
+            oFile = System.IO.File.OpenText(Path.Combine(Me.txtFolder.Text, "Test.doc"))
             Dim FileContent As String = oFile.ReadLine()
             ' Only an exact match of the first line counts as a usable folder.
             If FileContent = "This is a test File" Then
@@ -342,18 +340,21 @@ Public Class frmControlPanel
                     Dim strShortFilename As String
                     strFilename = dlg.FileName.ToString
                     strShortFilename = Path.GetFileName(strFilename)
-                    ' The profile row is updated only for a png, jpg, jpeg or bmp file whose short
-                    ' name ClsDMSFile does not already report as existing.
-                    If wf_IsImageFile(strFilename) = True And LobjImage.wf_CheckFileExists(strShortFilename) = False Then
-                        clsDataStore.Access.UpdateStatement("UPDATE [SM_USER_PROFILE] SET [VATREGNUM] = '" & strShortFilename.Replace("'", "''") & "' where NO_ACTIVE_SCHEMA = " & 4)
+                    ' Only a png, jpg, jpeg or bmp file is stored as the logo. The profile row is
+                    ' updated only when ClsDMSFile does not already report its short name as
+                    ' existing.
+                    If wf_IsImageFile(strFilename) = True Then
+                        If LobjImage.wf_CheckFileExists(strShortFilename) = False Then
+                            clsDataStore.Access.UpdateStatement("UPDATE [SM_USER_PROFILE] SET [VATREGNUM] = '" & strShortFilename.Replace("'", "''") & "' where NO_ACTIVE_SCHEMA = " & 4)
+                        End If
+                        Me.SrcImage.ImageLocation = strFilename
+                        LobjImage.ChangeFile(strFilename)
+                        LobjImage.Save(gmsCUSTOMER_TABLE_Name, 4)
+                        LobjImage = Nothing
+                        ' Later RetrieveFile, DeleteFile and Save calls act on this fresh instance.
+                        LobjImage = New ClsDMSFile
+                        LobjImage.RetrieveFile(strShortFilename, gmsCUSTOMER_TABLE_Name, 4)
                     End If
-                    Me.SrcImage.ImageLocation = strFilename
-                    LobjImage.ChangeFile(strFilename)
-                    LobjImage.Save(gmsCUSTOMER_TABLE_Name, 4)
-                    LobjImage = Nothing
-                    ' Later RetrieveFile, DeleteFile and Save calls act on this fresh instance.
-                    LobjImage = New ClsDMSFile
-                    LobjImage.RetrieveFile(strShortFilename, gmsCUSTOMER_TABLE_Name, 4)
                 Else
                     MsgBox("No file selected.", MsgBoxStyle.Critical, ProgramTitle)
                 End If

@@ -144,8 +144,11 @@ Public Class MainWindowTests
         Dim folder As TextBox = Member(panel, "txtFolder")
         Choosing(m_Dir, Sub() Invoke(panel, "btnFolderBrowse_Click"))
         Assert.Equal(m_Dir, folder.Text)
+        ' A Test.doc of the user's own in the folder is left as it is.
+        File.WriteAllText(Path.Combine(m_Dir, "Test.doc"), "my notes")
         Dim texts = Answering(DialogResult.OK, Sub() Invoke(panel, "btnCreateFolder_Click"))
         Assert.Equal({"Catalog already exists in this location. The folders will be created in this location."}, texts)
+        Assert.Equal("my notes", File.ReadAllText(Path.Combine(m_Dir, "Test.doc")))
         Answering(DialogResult.OK, Sub() Invoke(panel, "btnUpdate_Click"))
         Assert.Equal(m_Dir, Profile("VATREGNUM", "NO_ACTIVE_SCHEMA = 3"))
         Assert.Equal(m_Dir, clsProjectSettings.appDMSPath)
