@@ -53,6 +53,10 @@ Public Class frmWelcomeSplash
             MsgBox(ex.Message, MsgBoxStyle.Critical, ProgramTitle)
         End Try
 
+        ' Like the trial screen, the splash closes once its work is done, so it neither stays over
+        ' the login nor keeps a program without a login open.
+        Me.Close()
+
     End Sub
 
     ''' <summary>

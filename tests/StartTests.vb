@@ -78,6 +78,7 @@ Public Class StartTests
                                End Sub))
             Assert.Equal(dataFile, GlobalVariables.frmLogin IsNot Nothing AndAlso GlobalVariables.frmLogin.Visible)
             Assert.Equal(If(dataFile, "$", ""), Currency)
+            Assert.True(splash.IsDisposed)
         Finally
             sDataDirectory = old
         End Try
