@@ -130,5 +130,6 @@ Public Class frmLoginAs
     Private Sub frmLoginAs_Paint(sender As Object, e As PaintEventArgs) Handles Me.Paint
         Dim myPen As New System.Drawing.Pen(System.Drawing.Color.Gray, 2)
         e.Graphics.DrawRectangle(myPen, 0, 0, Me.Width, Me.Height)
+        myPen.Dispose()
     End Sub
 End Class

@@ -385,6 +385,7 @@ Partial Public Class frmMain
 
                 SetBackupPath(strPath)
                 BackupDatabase(strPath)
+                bResult = True
             End If
 
             strPath = Nothing

@@ -141,7 +141,8 @@ Public Class frmUserSplash
                 If IsDBNull(strFileName) Or strFileName = "" Then
                     Me.BackgroundImage = My.Resources.User_Splash
                 Else
-                    Me.BackgroundImage = Image.FromFile(strFullPath)
+                    ' Read from memory, so the logo file is not held open while the splash shows it.
+                    Me.BackgroundImage = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(strFullPath)))
                 End If
 
             End If

@@ -311,7 +311,7 @@ Module KD6kQkYpctaw2Q2sbL
             psi.WindowStyle = ProcessWindowStyle.Maximized 'Important to see process details
 
             p.StartInfo = psi
-            Process.Start(psi)
+            Process.Start(psi)?.Dispose()
             p.Dispose()
             psi = Nothing
         Catch ex As Exception
