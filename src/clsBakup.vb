@@ -8,7 +8,7 @@ Imports System.IO
 Public Class clsBakup
 
     Private EkjNYU0547 As String
-    Private WSINucB0Ul As String
+    Private m_strBackupPath As String
 
 
     '----------------------------
@@ -17,10 +17,10 @@ Public Class clsBakup
     <Editor(GetType(DMSPathEditor), GetType(System.Drawing.Design.UITypeEditor))>
     Public Property Backup_Path() As String
         Get
-            Return WSINucB0Ul
+            Return m_strBackupPath
         End Get
         Set(ByVal Value As String)
-            WSINucB0Ul = Value
+            m_strBackupPath = Value
         End Set
     End Property
 

@@ -378,9 +378,9 @@ Public Class frmCategory
 
     Private Sub setColor()
         Try
-            Me.BackColor = B6S7NImqL
+            Me.BackColor = FormBackColor
 
-            Me.ToolStrip1.BackColor = B6S7NImqL
+            Me.ToolStrip1.BackColor = FormBackColor
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "CirSys")

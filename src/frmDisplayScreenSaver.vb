@@ -87,7 +87,7 @@ Public Class frmDisplayScreenSaver
         Dim DMS As New ClsDMSFile
         Try
             If DT.Rows.Count > 0 Then
-                DMSPath = DMS.FetchDMSPath(es8PJG3YF, DMSRoomId)
+                DMSPath = DMS.FetchDMSPath(ModuleScreenSaver, DMSRoomId)
                 ' An empty path leaves both the image and INDX unchanged until a later tick
                 ' returns a path.
                 If DMSPath <> "" Then

@@ -115,13 +115,13 @@ Partial Public Class frmMain
 
     Private Sub mnuSupportPage_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         Me.Cursor = Cursors.WaitCursor
-        cYdtTfroL("http://www.vendor-site.example/support.php?id=" & RegistrationID)
+        OpenWithDefaultProgram("http://www.vendor-site.example/support.php?id=" & RegistrationID)
         Me.Cursor = Cursors.Arrow
     End Sub
 
     Private Sub mnuWebsite_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         Me.Cursor = Cursors.WaitCursor
-        cYdtTfroL("http://www.vendor-site.example/wp-content/uploads/2013/08/Online-User-Manual.pdf")
+        OpenWithDefaultProgram("http://www.vendor-site.example/wp-content/uploads/2013/08/Online-User-Manual.pdf")
         Me.Cursor = Cursors.Arrow
     End Sub
 
@@ -149,7 +149,7 @@ Partial Public Class frmMain
 
         Try
             Me.Cursor = Cursors.WaitCursor
-            cYdtTfroL("http://www.vendor-site.example/wp-content/uploads/2013/08/Online-User-Manual.pdf")
+            OpenWithDefaultProgram("http://www.vendor-site.example/wp-content/uploads/2013/08/Online-User-Manual.pdf")
             Me.Cursor = Cursors.Arrow
         Catch ex As Exception
             MsgBox(ex.Message, vbCritical, ProgramTitle)
@@ -455,13 +455,13 @@ Partial Public Class frmMain
             If Util.EditionType = 0 Or Util.EditionType = 1 Then
                 Select Case rnd.Next(1, 4)
                     Case 1
-                        cYdtTfroL("http://www.vendor-site.example/wp-content/uploads/2013/08/Online-User-Manual.pdf")
+                        OpenWithDefaultProgram("http://www.vendor-site.example/wp-content/uploads/2013/08/Online-User-Manual.pdf")
                     Case 2
-                        cYdtTfroL("http://www.vendor-site.example/wp-content/uploads/2013/08/Online-User-Manual.pdf")
+                        OpenWithDefaultProgram("http://www.vendor-site.example/wp-content/uploads/2013/08/Online-User-Manual.pdf")
                     Case 3
-                        cYdtTfroL("http://www.vendor-site.example/wp-content/uploads/2013/08/Online-User-Manual.pdf")
+                        OpenWithDefaultProgram("http://www.vendor-site.example/wp-content/uploads/2013/08/Online-User-Manual.pdf")
                     Case 4
-                        cYdtTfroL("http://www.vendor-site.example/wp-content/uploads/2013/08/Online-User-Manual.pdf")
+                        OpenWithDefaultProgram("http://www.vendor-site.example/wp-content/uploads/2013/08/Online-User-Manual.pdf")
                 End Select
             End If
 
@@ -475,19 +475,19 @@ Partial Public Class frmMain
 
     Private Sub mnuWebsite_Click_1(ByVal sender As Object, ByVal e As System.EventArgs)
         Me.Cursor = Cursors.WaitCursor
-        cYdtTfroL("http://www.vendor-site.example/wp-content/uploads/2013/08/Online-User-Manual.pdf")
+        OpenWithDefaultProgram("http://www.vendor-site.example/wp-content/uploads/2013/08/Online-User-Manual.pdf")
         Me.Cursor = Cursors.Arrow
     End Sub
 
     Private Sub mnuSupportPage_Click_1(ByVal sender As Object, ByVal e As System.EventArgs)
         Me.Cursor = Cursors.WaitCursor
-        cYdtTfroL("http://www.vendor-site.example/support.php?id=" & RegistrationID)
+        OpenWithDefaultProgram("http://www.vendor-site.example/support.php?id=" & RegistrationID)
         Me.Cursor = Cursors.Arrow
     End Sub
 
     Private Sub mnuWebsite_Click_2(ByVal sender As Object, ByVal e As System.EventArgs)
         Me.Cursor = Cursors.WaitCursor
-        cYdtTfroL("http://www.vendor-site.example/wp-content/uploads/2013/08/Online-User-Manual.pdf")
+        OpenWithDefaultProgram("http://www.vendor-site.example/wp-content/uploads/2013/08/Online-User-Manual.pdf")
         Me.Cursor = Cursors.Arrow
     End Sub
 
@@ -748,7 +748,7 @@ Partial Public Class frmMain
 
     Private Sub mnuHelpHotline_Click(ByVal sender As Object, ByVal e As EventArgs)
         Me.Cursor = Cursors.WaitCursor
-        cYdtTfroL("http://www.vendor-site.example/wp-content/uploads/2013/08/Online-User-Manual.pdf")
+        OpenWithDefaultProgram("http://www.vendor-site.example/wp-content/uploads/2013/08/Online-User-Manual.pdf")
         Me.Cursor = Cursors.Arrow
     End Sub
 

@@ -502,8 +502,8 @@ Public Class frmProduct
 
     Private Sub ApplyColors()
         Try
-            Me.BackColor = B6S7NImqL
-            tsMain.BackColor = B6S7NImqL
+            Me.BackColor = FormBackColor
+            tsMain.BackColor = FormBackColor
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, ClsMsg.GetMessage(48))

@@ -97,7 +97,7 @@ Partial Public Class frmReports
 
             ultraGridExcelExporter1.Export(Me.ultraGrid1, fileName)
             MsgBox("PDF súbor sa vytvoril: " & fileName, MsgBoxStyle.Information, "asistent")
-            cYdtTfroL(fileName)
+            OpenWithDefaultProgram(fileName)
 
             datum = Nothing
             cas = Nothing
@@ -152,7 +152,7 @@ Partial Public Class frmReports
 
             ultraGridExcelExporter1.Export(Me.ultraGrid1, fileName)
             MsgBox("PDF súbor sa vytvoril: " & fileName, MsgBoxStyle.Information, "asistent")
-            cYdtTfroL(fileName)
+            OpenWithDefaultProgram(fileName)
 
             datum = Nothing
             cas = Nothing

@@ -19,7 +19,7 @@ Public Class frmTrialSplash
 
     Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
         Me.Cursor = Cursors.WaitCursor
-        cYdtTfroL("https://www.novacircle.example")
+        OpenWithDefaultProgram("https://www.novacircle.example")
         Me.Cursor = Cursors.Arrow
     End Sub
 
@@ -53,7 +53,7 @@ Public Class frmTrialSplash
 
     Private Sub btnStart_Click(ByVal sender As Object, ByVal e As EventArgs)
         Try
-            cYdtTfroL("https://www.novacircle.example")
+            OpenWithDefaultProgram("https://www.novacircle.example")
         Catch
         End Try
     End Sub
@@ -104,10 +104,10 @@ Public Class frmTrialSplash
             Application.Exit()
             ' Term types 0 and 1 always open the page; type 4 opens it only once expired.
             If modSession.LicenseTermType = 0 Or modSession.LicenseTermType = 1 Then
-                cYdtTfroL("https://www.novacircle.example")
+                OpenWithDefaultProgram("https://www.novacircle.example")
             ElseIf modSession.LicenseTermType = 4 Then
                 If modLicense.Encrypter.IsExpired() = True Then
-                    cYdtTfroL("https://www.novacircle.example")
+                    OpenWithDefaultProgram("https://www.novacircle.example")
                 End If
             End If
         Catch ex As Exception

@@ -10,14 +10,14 @@ Imports ICSharpCode.SharpZipLib.Zip
 Public Class BackupTests
     Private Shared ReadOnly AppPath As String = Path.GetDirectoryName(GetType(frmMain).Assembly.Location)
     Private Shared ReadOnly Globals As Type = GetType(frmMain).Assembly.GetType("Modules.GlobalVariables")
-    Private Shared ReadOnly Module1 As Type = GetType(frmMain).Assembly.GetType("g7kZZru5PB9I7KJFWS.KD6kQkYpctaw2Q2sbL")
+    Private Shared ReadOnly CommonModule As Type = GetType(frmMain).Assembly.GetType("Modules.modCommon")
     Private ReadOnly catalog As String = Path.Combine(AppPath, "Resources", "Catalog")
     Private ReadOnly picture As String = Path.Combine(catalog, "Categories", "9001", "backup.png")
     Private ReadOnly folder As String = Path.Combine(Path.GetTempPath(), "backup-" & Guid.NewGuid().ToString("N"))
 
     Private Shared Sub SetFolder(ByVal value As String)
         clsDataStore.Access.FillStatementWithParameters("UPDATE tblSettings SET SettingValue = @p0, IsEnabled = 0 WHERE SettingID = 3", value)
-        Module1.GetMethod("SetBackupPath").Invoke(Nothing, {value})
+        CommonModule.GetMethod("SetBackupPath").Invoke(Nothing, {value})
     End Sub
 
     Private Shared Function Setting(ByVal id As Integer) As String
@@ -64,7 +64,7 @@ Public Class BackupTests
                     Assert.StartsWith("Backup completed successfully: ", texts.Last())
                 End Using
                 Assert.Equal(folder, Setting(3))
-                Assert.Equal(folder, Module1.GetMethod("GetBackupPath").Invoke(Nothing, Nothing))
+                Assert.Equal(folder, CommonModule.GetMethod("GetBackupPath").Invoke(Nothing, Nothing))
                 Dim zip As String = Archives().Single()
                 Assert.Matches("^\d\d_\d{4}$", Path.GetFileName(Path.GetDirectoryName(zip)))
                 Using archive As New ZipFile(zip)

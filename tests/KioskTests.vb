@@ -2,7 +2,6 @@ Imports System.Drawing
 Imports System.IO
 Imports System.Reflection
 Imports Modules
-Imports g7kZZru5PB9I7KJFWS
 
 ''' <summary>
 ''' The kiosk as catalogue staff use it: user splash, category browser, item browser, screen saver.
@@ -232,8 +231,8 @@ Public Class KioskTests
         Dim saved As DataRow = clsDataStore.Access.FillStatement("SELECT Room1, Room2, DMSID FROM ScreenSaverTime").Rows(0)
         Try
             clsDataStore.Access.FillStatementWithParameters("UPDATE ScreenSaverTime SET Room1 = @p0, Room2 = @p1", "kiosk-s1.png", "kiosk-s2.png")
-            Picture(es8PJG3YF, CLng(saved("DMSID")), "kiosk-s1.png", 31, 11)
-            Picture(es8PJG3YF, CLng(saved("DMSID")), "kiosk-s2.png", 32, 12)
+            Picture(ModuleScreenSaver, CLng(saved("DMSID")), "kiosk-s1.png", 31, 11)
+            Picture(ModuleScreenSaver, CLng(saved("DMSID")), "kiosk-s2.png", 32, 12)
             Dim frm As New frmDisplayScreenSaver
             Act(frm)
             Dim timer As Timer = Member(frm, "tmrChange")

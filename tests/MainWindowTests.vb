@@ -1,6 +1,5 @@
 Imports System.IO
 Imports Modules
-Imports g7kZZru5PB9I7KJFWS
 
 ''' <summary>
 ''' The supervisor's main window and its menus, the configuration screen (ADMIN > Users > Create

@@ -1,7 +1,6 @@
 Imports System.IO
 Imports System.Reflection
 Imports Modules
-Imports g7kZZru5PB9I7KJFWS
 
 ''' <summary>
 ''' The program's start as a new user meets it: the trial screen, "login as", the login and the

@@ -47,7 +47,7 @@ Module GlobalVariables
     ''' The logo, which the user splash also shows, is kept in the ScreenSaver folder, which a
     ''' restore brings back.
     ''' </summary>
-    Public Const gmsCUSTOMER_TABLE_Name As String = es8PJG3YF
+    Public Const gmsCUSTOMER_TABLE_Name As String = ModuleScreenSaver
     Public Const cf_SplashPicture As String = gmsCUSTOMER_TABLE_Name
     Public Const gmsItem As String = "Catalog"
     Public Const gmsImageFiles As String = "Image Files (*.png;*.jpg;*.jpeg;*.bmp)|*.png;*.jpg;*.jpeg;*.bmp"

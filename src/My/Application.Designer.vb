@@ -19,7 +19,7 @@ Namespace My
         Protected Overrides Sub OnCreateMainForm()
             CheckLicenseStatus()
             If daily_Counter_clsPtr.IsValid() Then
-                vLdNjOSXc()
+                ShowWelcomeSplash()
                 Me.MainForm = Global.frmWelcomeSplash
             Else
                 SysVarFill()

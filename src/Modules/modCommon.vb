@@ -5,8 +5,8 @@ Imports ojAgm6SMK9gbcZePLT
 Imports HAdNOVKRr7iJxLMTPX
 Imports C0umACcCfgPNdHA48Z
 
-Namespace g7kZZru5PB9I7KJFWS
-Module KD6kQkYpctaw2Q2sbL
+Namespace Modules
+Module modCommon
 
     Public Const wluBLcpHr As Integer = 0
     Public Const yTuTP4wHu As Integer = 1
@@ -20,25 +20,25 @@ Module KD6kQkYpctaw2Q2sbL
 
     Public Const zcpGr42yB As String = "DigitalInteractiveCatalogSoftware_DMS"
 
-    Public Const f1GlwfUAZ As String = "Branding"
+    Public Const ModuleBranding As String = "Branding"
 
-    Public Const ksss3NA1S As String = "Product"
+    Public Const ModuleProduct As String = "Product"
 
-    Public Const RgnDfDhjL As String = "Category"
-    Public Const es8PJG3YF As String = "ScreenSaver"
+    Public Const ModuleCategory As String = "Category"
+    Public Const ModuleScreenSaver As String = "ScreenSaver"
 
 
 #Region "Environment"
 
 
     Public Vg18mr4gX As Object
-    Public Enum hXi9c89fyTuP4wHujl
-        WW94hO7khSKZ71WpOHS = 0
-        MUrYJ67EiH3LyZQ996Rr = 1
+    Public Enum HomeScreen
+        MainWindow = 0
+        CategoryBrowser = 1
     End Enum
-    Public LeXwHghPW As Form
+    Public HomeForm As Form
 
-    Public Sub vLdNjOSXc()
+    Public Sub ShowWelcomeSplash()
         frmWelcomeSplash.Show()
     End Sub
 
@@ -66,17 +66,17 @@ Module KD6kQkYpctaw2Q2sbL
     End Sub
 
     ''' <summary>
-    ''' The target is cleared first, so a value outside the enum leaves LeXwHghPW as Nothing rather
+    ''' The target is cleared first, so a value outside the enum leaves HomeForm as Nothing rather
     ''' than the previous form.
     ''' </summary>
-    Public Sub DLt67kZZr(ByVal procedure As hXi9c89fyTuP4wHujl)
+    Public Sub SetHomeForm(ByVal procedure As HomeScreen)
         Try
-            LeXwHghPW = Nothing
+            HomeForm = Nothing
             Select Case procedure
-                Case hXi9c89fyTuP4wHujl.WW94hO7khSKZ71WpOHS
-                    LeXwHghPW = frmMain
-                Case hXi9c89fyTuP4wHujl.MUrYJ67EiH3LyZQ996Rr
-                    LeXwHghPW = frmBrowseCategory
+                Case HomeScreen.MainWindow
+                    HomeForm = frmMain
+                Case HomeScreen.CategoryBrowser
+                    HomeForm = frmBrowseCategory
             End Select
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, Ka5QpYjjdBcGoSO4lD.w0TVFWGyiC(48))
@@ -92,7 +92,7 @@ Module KD6kQkYpctaw2Q2sbL
     Public oyLRGxV5H As String
     Public q1Um72BrO As String
 
-    Public B6S7NImqL As System.Drawing.Color
+    Public FormBackColor As System.Drawing.Color
     Private yqjvF6Pwa As String
     Private YRAWOr0qM As String
     Private EPxrAQFAb As String
@@ -292,7 +292,7 @@ Module KD6kQkYpctaw2Q2sbL
     ''' <summary>
     ''' Accepts a file path or a link and opens it with the program Windows associates with it.
     ''' </summary>
-    Public Sub cYdtTfroL(ByVal URL As String)
+    Public Sub OpenWithDefaultProgram(ByVal URL As String)
         'Open the file in the default program
         Try
             Dim p As New Process()
@@ -356,7 +356,7 @@ Module KD6kQkYpctaw2Q2sbL
     ''' Reads the setting with id 3 and stores it through SetBackupPath. On failure a message is shown
     ''' and the stored value is not changed.
     ''' </summary>
-    Public Sub q4xCErJVr()
+    Public Sub LoadBackupPath()
         Dim prevValue As String
         Try
             prevValue = clsDataStore.Access.GetSingleValue(Ka5QpYjjdBcGoSO4lD.w0TVFWGyiC(778) & ClsFieldParser.FieldIsNull(Ka5QpYjjdBcGoSO4lD.w0TVFWGyiC(796), "") & Ka5QpYjjdBcGoSO4lD.w0TVFWGyiC(816) & 3)
@@ -368,7 +368,7 @@ Module KD6kQkYpctaw2Q2sbL
     ''' <summary>
     ''' Same query as the one above, but it reads id 2 into Currency.
     ''' </summary>
-    Public Sub SCloUImlC()
+    Public Sub LoadCurrency()
         Dim prevValue As String
         Try
             prevValue = clsDataStore.Access.GetSingleValue(Ka5QpYjjdBcGoSO4lD.w0TVFWGyiC(778) & ClsFieldParser.FieldIsNull(Ka5QpYjjdBcGoSO4lD.w0TVFWGyiC(796), "") & Ka5QpYjjdBcGoSO4lD.w0TVFWGyiC(900) & 2)
@@ -378,8 +378,8 @@ Module KD6kQkYpctaw2Q2sbL
         End Try
     End Sub
 
-    Private eMKI9gbcZ As String
-    Private rPLJTEvpL As String
+    Private m_strBackupPath As String
+    Private m_strCurrency As String
 
     Public Function pAQdZwSaU() As Boolean
         Return slDAZjAgm
@@ -389,21 +389,21 @@ Module KD6kQkYpctaw2Q2sbL
     End Sub
 
     Public Function GetBackupPath() As String
-        Return eMKI9gbcZ
+        Return m_strBackupPath
     End Function
     Public Sub SetBackupPath(ByVal value As String)
-        eMKI9gbcZ = value
+        m_strBackupPath = value
     End Sub
 
     ''' <summary>
-    ''' Holds the value loaded by SCloUImlC and is shared across the whole application.
+    ''' Holds the value loaded by LoadCurrency and is shared across the whole application.
     ''' </summary>
     Public Property Currency() As String
         Get
-            Return rPLJTEvpL
+            Return m_strCurrency
         End Get
         Set(ByVal Value As String)
-            rPLJTEvpL = Value
+            m_strCurrency = Value
         End Set
     End Property
 
