@@ -381,7 +381,7 @@ Partial Public Class frmMain
                 clsDataStore.Access.UpdateStatement("UPDATE tblSettings SET IsEnabled = " & ClsValueParser.BooleanValue(True) & "" & " WHERE SettingID = " & Util.SettingID.BackupPath)
                 ' Single quotes are doubled for the SQL literal. For example, D:\Shop's Backups is
                 ' stored as D:\Shop''s Backups.
-                clsDataStore.Access.UpdateStatement("UPDATE tblSettings SET SettingValue = '" & strPath.Replace("'", "''") & "' WHERE SettingID = " & CStr(3))
+                clsDataStore.Access.UpdateStatement("UPDATE tblSettings SET SettingValue = '" & strPath.Replace("'", "''") & "' WHERE SettingID = " & Util.SettingID.BackupPath)
 
                 SetBackupPath(strPath)
                 BackupDatabase(strPath)

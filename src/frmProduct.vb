@@ -348,12 +348,12 @@ Public Class frmProduct
                 txtDescription.Text = IIf(IsDBNull(dt.Rows(0).Item("Aciklama")) = True, "", dt.Rows(0).Item("Aciklama"))
 
                 If IsDBNull(dt.Rows(0).Item("Fiyat")) = True Then
-                    txtPrice.Text = CStr(0)
+                    txtPrice.Text = "0"
                 Else
                     txtPrice.Text = dt.Rows(0).Item("Fiyat").ToString
                 End If
                 If IsDBNull(dt.Rows(0).Item("kampanya_fiyat")) = True Then
-                    txtCampaignPrice.Text = CStr(0)
+                    txtCampaignPrice.Text = "0"
                 Else
                     txtCampaignPrice.Text = dt.Rows(0).Item("kampanya_fiyat").ToString
                 End If

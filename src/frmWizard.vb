@@ -91,7 +91,7 @@ Public Class frmWizard
             Transactions.BeginTransaction()
             Dim productLines As String() = tbAddress_Product.Lines
             For i As Integer = 0 To productLines.Length - 1
-                Dim chemical As String = productLines(i).ToString()
+                Dim profileName As String = productLines(i)
                 ' When c_licenseStatus is 0, only line indexes 0 to 49 are read. Blank lines
                 ' count toward the cap, so 60 lines with 12 blanks among the first 50 store at
                 ' most 38 names.
@@ -100,29 +100,29 @@ Public Class frmWizard
                 End If
 
                 ' Lines are not trimmed here, so a line of only spaces is still inserted.
-                If chemical <> "" Then
+                If profileName <> "" Then
                     ' Names are cut to their first 50 characters, and quotes are stripped after
                     ' that, which can shorten the value further.
-                    chemical = Mid(chemical, 1, 50)
+                    profileName = Mid(profileName, 1, 50)
                     ' Single quotes are removed because the name is placed between quotes in the
                     ' SQL text.
-                    Dim SQL As String = "Insert into Client_Profile_Tbl(Profile_Name,Agent_Id,Profile_Status) Values('" & chemical.Replace("'", "") & "',0,1)"
+                    Dim SQL As String = "Insert into Client_Profile_Tbl(Profile_Name,Agent_Id,Profile_Status) Values('" & profileName.Replace("'", "") & "',0,1)"
                     Transactions.InsertStatement(SQL)
                 End If
             Next
 
             Dim clientLines As String() = tbAddress_Clients.Lines
             For i As Integer = 0 To clientLines.Length - 1
-                Dim chemical As String = clientLines(i).ToString()
+                Dim profileName As String = clientLines(i)
                 ' When MaxRecords is 0, only the first 5 client lines (indexes 0 to 4) are read,
                 ' and blank lines count toward them.
                 If i >= 5 And c_licenseStatus = 0 Then
                     Exit For
                 End If
 
-                If chemical <> "" Then
-                    chemical = Mid(chemical, 1, 50)
-                    Dim SQL As String = "Insert into Client_Profile_Type_Tbl(Profile_Type_Name,Profile_Type_Status) Values('" & chemical.Replace("'", "") & "',1)"
+                If profileName <> "" Then
+                    profileName = Mid(profileName, 1, 50)
+                    Dim SQL As String = "Insert into Client_Profile_Type_Tbl(Profile_Type_Name,Profile_Type_Status) Values('" & profileName.Replace("'", "") & "',1)"
                     Transactions.InsertStatement(SQL)
                 End If
             Next
@@ -406,12 +406,12 @@ Public Class frmWizard
                     If i >= 50 And c_licenseStatus = 0 Then
                         Exit For
                     End If
-                    Dim chemical As String = CType(tbAddress_Product.Lines(i).ToString(), String)
-                    chemical = CType(Trim(chemical.Replace("'", "")), String)
+                    Dim profileName As String = tbAddress_Product.Lines(i)
+                    profileName = Trim(profileName.Replace("'", ""))
 
-                    If chemical <> "" Then
-                        chemical = Mid(chemical, 1, 50)
-                        Dim SQL As String = "Insert into Client_Profile_Tbl(Profile_Name,Agent_Id,Profile_Status) Values('" & chemical.Replace("'", "") & "',0,1)"
+                    If profileName <> "" Then
+                        profileName = Mid(profileName, 1, 50)
+                        Dim SQL As String = "Insert into Client_Profile_Tbl(Profile_Name,Agent_Id,Profile_Status) Values('" & profileName.Replace("'", "") & "',0,1)"
                         Transactions.InsertStatement(SQL)
                     End If
                 Next
@@ -422,12 +422,12 @@ Public Class frmWizard
                     If i >= 5 And c_licenseStatus = 0 Then
                         Exit For
                     End If
-                    Dim chemical As String = CType(tbAddress_Clients.Lines(i).ToString(), String)
-                    chemical = CType(Trim(chemical.Replace("'", "")), String)
+                    Dim profileName As String = tbAddress_Clients.Lines(i)
+                    profileName = Trim(profileName.Replace("'", ""))
 
-                    If chemical <> "" Then
-                        chemical = Mid(chemical, 1, 50)
-                        Dim SQL As String = "Insert into Client_Profile_Type_Tbl(Profile_Type_Name,Profile_Type_Status) Values('" & chemical.Replace("'", "") & "',1)"
+                    If profileName <> "" Then
+                        profileName = Mid(profileName, 1, 50)
+                        Dim SQL As String = "Insert into Client_Profile_Type_Tbl(Profile_Type_Name,Profile_Type_Status) Values('" & profileName.Replace("'", "") & "',1)"
                         Transactions.InsertStatement(SQL)
                     End If
                 Next
@@ -438,7 +438,7 @@ Public Class frmWizard
             If tbAddress_Product.Text <> "" And tbAddress_Clients.Text <> "" Then
                 intID = CType(Transactions.GetSingleValue("Select Top 1 Profile_Id from Client_Profile_Tbl order by Profile_Id Desc"), Integer)
                 ' There is no WHERE clause, so every row of Agent_Tbl gets this same profile id.
-                Dim SQL As String = "Update Agent_Tbl Set General_Profile_Id = " & CType(intID, String)
+                Dim SQL As String = "Update Agent_Tbl Set General_Profile_Id = " & intID
                 Transactions.UpdateStatement(SQL)
             End If
 

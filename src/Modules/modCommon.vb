@@ -295,7 +295,6 @@ Module modCommon
     Public Sub OpenWithDefaultProgram(ByVal URL As String)
         'Open the file in the default program
         Try
-            Dim p As New Process()
             Dim psi As New ProcessStartInfo()
             psi.FileName = URL
             ' Shell execution is needed so documents and links open in their associated program
@@ -310,10 +309,7 @@ Module modCommon
             ' A maximized window is only a request, and the launched program may ignore it.
             psi.WindowStyle = ProcessWindowStyle.Maximized 'Important to see process details
 
-            p.StartInfo = psi
             Process.Start(psi)?.Dispose()
-            p.Dispose()
-            psi = Nothing
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, Ka5QpYjjdBcGoSO4lD.w0TVFWGyiC(48))
         End Try
